@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripMenuItem10 As ToolStripSeparator
+    Friend WithEvents MenuAbrirconPaint As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As ToolStripSeparator
+    Friend WithEvents MenuAbrirPaint As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As ToolStripSeparator
+    Friend WithEvents MenuDegradadoDelColor As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As ToolStripSeparator
+    Friend WithEvents MenuDistorsiónDeImagen As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As ToolStripSeparator
+    Friend WithEvents MenuImagenPasion As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem18 As ToolStripSeparator
+    Friend WithEvents MenuImagenSelvatica As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem27 As ToolStripSeparator
+    Friend WithEvents MenuColorizacionEspecial As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem22 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem28 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem29 As ToolStripSeparator
+    Friend WithEvents MenuGrisesDesdeTonoHSL As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem30 As ToolStripSeparator
+    Friend WithEvents MenuFotoCopiaBlancosyNegros As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem31 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem24 As ToolStripSeparator
+    Friend WithEvents MenuEspecialBGRMetodoPol As ToolStripMenuItem
+    Friend WithEvents VentanaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MenuCrearMarco As ToolStripMenuItem
+    Friend WithEvents AyudaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AcercaDeToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem32 As ToolStripSeparator
+    Friend WithEvents MenuCrearSeparacionHorizontal As ToolStripMenuItem
+    Friend WithEvents MenuCrearSeparacionVertical As ToolStripMenuItem
+    Friend WithEvents MenuCrearSeparacionHorizontalYVertical As ToolStripMenuItem
+    Friend WithEvents MenuMonoCromo As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem33 As ToolStripSeparator
+    Friend WithEvents MenuNuevaVentanaApp As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem34 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem35 As ToolStripSeparator
+    Friend WithEvents MenuAbrirTodoBlanco As ToolStripMenuItem
+    Friend WithEvents MenuAbrirTodoNegro As ToolStripMenuItem
+    Friend WithEvents BlancoPredeterminado As PictureBox
+    Friend WithEvents ToolStripMenuItem36 As ToolStripSeparator
+    Friend WithEvents MenuGrisRealCompresion As ToolStripMenuItem
+    Friend WithEvents MenuGrisStandarPol As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem37 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem38 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem39 As ToolStripSeparator
+End Class
