@@ -277,7 +277,7 @@ Partial Public Class Form1
         Return ColorPixel
     End Function
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error Resume Next
 
         Dim NombredeArchivo As String
@@ -298,7 +298,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs)
+    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         On Error Resume Next
 
         ' Minimum window size is 600 by 400.
@@ -320,7 +320,7 @@ Partial Public Class Form1
     Private Sub DialogoAbrirArchivo_FileOk(sender As Object, e As CancelEventArgs)
     End Sub
 
-    Private Sub MenuAbrirArchivo_Click(sender As Object, e As EventArgs)
+    Private Sub MenuAbrirArchivo_Click(sender As Object, e As EventArgs) Handles MenuAbrirArchivo.Click
         On Error Resume Next
 
         Dim DialogoAbrirArchivo = New OpenFileDialog With {
@@ -337,7 +337,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub MenuGuardarComo_Click(sender As Object, e As EventArgs)
+    Private Sub MenuGuardarComo_Click(sender As Object, e As EventArgs) Handles MenuGuardarComo.Click
         On Error Resume Next
 
         Dim DialogoAbrirArchivo = New SaveFileDialog With {
@@ -359,7 +359,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MenuGuardar_Click(sender As Object, e As EventArgs)
+    Private Sub MenuGuardar_Click(sender As Object, e As EventArgs) Handles MenuGuardar.Click
         On Error Resume Next
         IO.File.Delete(ArchivoMaestro)
         ImagenUsuario.Image.Save(ArchivoMaestro)
@@ -374,7 +374,7 @@ Partial Public Class Form1
         wnd.Close()
     End Sub
 
-    Private Sub MenuRotarHorizontalmente_Click(sender As Object, e As EventArgs)
+    Private Sub MenuRotarHorizontalmente_Click(sender As Object, e As EventArgs) Handles MenuRotarHorizontalmente.Click
         On Error Resume Next
 
         Dim wnd As New Graficos
@@ -382,7 +382,7 @@ Partial Public Class Form1
         wnd.Close()
     End Sub
 
-    Private Sub MenuRotarVerticalmente_Click(sender As Object, e As EventArgs)
+    Private Sub MenuRotarVerticalmente_Click(sender As Object, e As EventArgs) Handles MenuRotarVerticalmente.Click
         On Error Resume Next
 
         Dim wnd As New Graficos
@@ -390,13 +390,13 @@ Partial Public Class Form1
         wnd.Close()
     End Sub
 
-    Private Sub MenuReabrirArchivo_Click(sender As Object, e As EventArgs)
+    Private Sub MenuReabrirArchivo_Click(sender As Object, e As EventArgs) Handles MenuReabrirArchivo.Click
         On Error Resume Next
 
         CargaelArchivo(ArchivoMaestro)
     End Sub
 
-    Private Sub MenuCerrarArchivo_Click(sender As Object, e As EventArgs)
+    Private Sub MenuCerrarArchivo_Click(sender As Object, e As EventArgs) Handles MenuCerrarArchivo.Click
         On Error Resume Next
 
         ' Only asks for confirmation when a file is loaded.
@@ -409,7 +409,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ImagenUsuario_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub ImagenUsuario_MouseMove(sender As Object, e As MouseEventArgs) Handles ImagenUsuario.MouseMove
         On Error Resume Next
 
         ' Maps control coordinates to image pixels, assuming the image is stretched to fill the
@@ -453,7 +453,7 @@ Partial Public Class Form1
         If (myHsl.L >= 0.0 And myHsl.L <= 0.09) Then DimeColoresBase = "Negros"
     End Function
 
-    Private Sub ImagenUsuario_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub ImagenUsuario_MouseUp(sender As Object, e As MouseEventArgs) Handles ImagenUsuario.MouseUp
         On Error Resume Next
 
         Dim ElColor As Color
@@ -471,7 +471,7 @@ Partial Public Class Form1
         PropiedadHSL.Text = "Tono: " & myHsl.H & " " & ColorBase & vbNewLine & "Iluminación:" & vbNewLine & myHsl.L & vbNewLine & "Saturación:" & vbNewLine & myHsl.S
     End Sub
 
-    Private Sub MenuCopiar_Click(sender As Object, e As EventArgs)
+    Private Sub MenuCopiar_Click(sender As Object, e As EventArgs) Handles MenuCopiar.Click
         On Error Resume Next
 
         Clipboard.SetImage(ImagenUsuario.Image)

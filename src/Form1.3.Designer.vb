@@ -24,7 +24,7 @@ Partial Class Form1
     Friend WithEvents ToolStripMenuItem31 As ToolStripSeparator
     Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
     Friend WithEvents ToolStripMenuItem24 As ToolStripSeparator
-    Friend WithEvents MenuEspecialBGRMetodoPol As ToolStripMenuItem
+    Friend WithEvents MenuEspecialBGRMetodoPelleno As ToolStripMenuItem
     Friend WithEvents VentanaToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents MenuCrearMarco As ToolStripMenuItem
     Friend WithEvents AyudaToolStripMenuItem As ToolStripMenuItem
@@ -43,7 +43,7 @@ Partial Class Form1
     Friend WithEvents BlancoPredeterminado As PictureBox
     Friend WithEvents ToolStripMenuItem36 As ToolStripSeparator
     Friend WithEvents MenuGrisRealCompresion As ToolStripMenuItem
-    Friend WithEvents MenuGrisStandarPol As ToolStripMenuItem
+    Friend WithEvents MenuGrisStandarPelleno As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem37 As ToolStripSeparator
     Friend WithEvents ToolStripMenuItem38 As ToolStripSeparator
     Friend WithEvents ToolStripMenuItem39 As ToolStripSeparator

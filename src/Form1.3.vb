@@ -1,11 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' This sub has no Handles clause, so it runs only if a Click event is attached to it with
-    ''' AddHandler. The same holds for every other handler here without a Handles clause.
-    ''' </summary>
-    Private Sub MenuPegar_Click(sender As Object, e As EventArgs)
+    Private Sub MenuPegar_Click(sender As Object, e As EventArgs) Handles MenuPegar.Click
         ' With On Error Resume Next, a failing line is skipped and execution carries on at the
         ' next one. If GetImage fails, the labels below report the size of the picture that was
         ' already displayed.
@@ -27,7 +23,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MenuCambiarValoresHSL_Click(sender As Object, e As EventArgs)
+    Private Sub MenuCambiarValoresHSL_Click(sender As Object, e As EventArgs) Handles MenuCambiarValoresHSL.Click
         On Error Resume Next
         Dim Pasa As Boolean
         Dim DialogoHSL As New CambiarHSL
@@ -35,7 +31,7 @@ Partial Public Class Form1
         DialogoHSL.Close()
     End Sub
 
-    Private Sub MenuRotacionArbitraria_Click(sender As Object, e As EventArgs)
+    Private Sub MenuRotacionArbitraria_Click(sender As Object, e As EventArgs) Handles MenuRotacionArbitraria.Click
         On Error Resume Next
         Dim Pasa As Boolean
         Dim DialogoHSL As New RotacionArbitraria
@@ -43,7 +39,7 @@ Partial Public Class Form1
         DialogoHSL.Close()
     End Sub
 
-    Private Sub MenuRotar180_Click(sender As Object, e As EventArgs)
+    Private Sub MenuRotar180_Click(sender As Object, e As EventArgs) Handles MenuRotar180.Click
         On Error Resume Next
         Dim DialogoRotar As New Graficos
         ' Two successive quarter turns make the half turn. The second call works on the result of
@@ -53,7 +49,7 @@ Partial Public Class Form1
         DialogoRotar.Close()
     End Sub
 
-    Private Sub MenuConvertirEscalaDeGrisesEnColor_Click(sender As Object, e As EventArgs)
+    Private Sub MenuConvertirEscalaDeGrisesEnColor_Click(sender As Object, e As EventArgs) Handles MenuConvertirEscalaDeGrisesEnColor.Click
         On Error Resume Next
         Dim DialogoColor As New CambioSuperFiltro
         Dim pasa As Boolean
@@ -62,10 +58,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Performs the same steps as MenuFusionSegundaImagen_Click, but this copy has no Handles
-    ''' clause.
+    ''' Performs the same steps as MenuFusionSegundaImagen_Click, for the Herramientas item.
     ''' </summary>
-    Private Sub MenuFusionDe2Imagenes_Click(sender As Object, e As EventArgs)
+    Private Sub MenuFusionDe2Imagenes_Click(sender As Object, e As EventArgs) Handles MenuFusionDe2Imagenes.Click
         On Error Resume Next
         Dim DialogoAbrir As New OpenFileDialog
         DialogoAbrir.Title = "Abrir Archivo a Fusionar"
@@ -82,7 +77,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub MenuAclararImagen_Click(sender As Object, e As EventArgs)
+    Private Sub MenuAclararImagen_Click(sender As Object, e As EventArgs) Handles MenuAclararImagen.Click
         On Error Resume Next
         Dim AclarandoColor As New Graficos
         ' The three 16s are the per-channel arguments. Darkening passes the same values, so one
@@ -143,7 +138,7 @@ Partial Public Class Form1
         Duplicar.Close()
     End Sub
 
-    Private Sub MenuAbrirDirectorio_Click(sender As Object, e As EventArgs)
+    Private Sub MenuAbrirDirectorio_Click(sender As Object, e As EventArgs) Handles MenuAbrirDirectorio.Click
         On Error Resume Next
         Dim AbrirCarpeta As Graficos
         If DialogoAbrirCarpeta.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -155,7 +150,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub MenuSalirPrograma_Click(sender As Object, e As EventArgs)
+    Private Sub MenuSalirPrograma_Click(sender As Object, e As EventArgs) Handles MenuSalirPrograma.Click
         On Error Resume Next
         ' VB string comparison treats Nothing and "" as equal. So the confirmation appears only
         ' once ArchivoMaestro holds a non-empty value; otherwise the form closes at once.
@@ -435,7 +430,7 @@ Partial Public Class Form1
         CambiarGris.Close()
     End Sub
 
-    Private Sub MenuEspecialBGRMetodoPol_Click(sender As Object, e As EventArgs) Handles MenuEspecialBGRMetodoPol.Click
+    Private Sub MenuEspecialBGRMetodoPol_Click(sender As Object, e As EventArgs) Handles MenuEspecialBGRMetodoPelleno.Click
         On Error Resume Next
         Dim CambiarGris As New Graficos
         CambiarGris.ConvertirColorAGrisesBGR(ImagenUsuario)
@@ -535,7 +530,7 @@ Partial Public Class Form1
         GrisNuevo.Close()
     End Sub
 
-    Private Sub MenuGrisStandarPol_Click(sender As Object, e As EventArgs) Handles MenuGrisStandarPol.Click
+    Private Sub MenuGrisStandarPol_Click(sender As Object, e As EventArgs) Handles MenuGrisStandarPelleno.Click
         On Error Resume Next
         Dim GrisNuevo As New Graficos
         GrisNuevo.EstablecerGrisesEspeciales(ImagenUsuario)

@@ -2,7 +2,6 @@ Imports System.Drawing.Imaging
 Imports System.Media
 Imports System.Runtime.CompilerServices
 Imports System.Runtime.InteropServices
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

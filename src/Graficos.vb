@@ -659,6 +659,69 @@ Public Class Graficos
     End Sub
 
     ''' <summary>
+    ''' Joins the upper half of Image1 with the lower half of Image2, along the horizontal line that
+    ''' CrearVentanasHorizontal draws. Image2 is stretched to Image1's size first, as in
+    ''' MezclarImagenes, and the result goes to Image1.
+    ''' </summary>
+    Public Sub UnirImagenesHorizontal(ByRef Image1 As PictureBox, ByRef Image2 As PictureBox, Optional ByVal ViewProgreso As Boolean = True)
+        UnirMitades(Image1, Image2, ViewProgreso, True)
+    End Sub
+
+    ''' <summary>
+    ''' Joins the left half of Image1 with the right half of Image2, stretched to Image1's size.
+    ''' </summary>
+    Public Sub UnirImagenesVertical(ByRef Image1 As PictureBox, ByRef Image2 As PictureBox, Optional ByVal ViewProgreso As Boolean = True)
+        UnirMitades(Image1, Image2, ViewProgreso, False)
+    End Sub
+
+    Private Sub UnirMitades(ByRef Image1 As PictureBox, ByRef Image2 As PictureBox, ByVal ViewProgreso As Boolean, ByVal Horizontal As Boolean)
+        On Error Resume Next
+        Dim Bitmap1 As Bitmap
+        Dim Bitmap2 As Bitmap
+        Dim BitmapResult As Bitmap
+        Dim Primera As Boolean
+
+        Imagen1.Image = Image1.Image.Clone
+        Imagen2.Image = Image2.Image.Clone
+        Bitmap1 = New Bitmap(Imagen1.Image, Image1.Image.Width, Image1.Image.Height)
+        Bitmap2 = New Bitmap(Imagen2.Image, Image1.Image.Width, Image1.Image.Height)
+        BitmapResult = New Bitmap(Imagen1.Image, Image1.Image.Width, Image1.Image.Height)
+
+        Progreso.Minimum = 0
+        Progreso.Maximum = Bitmap1.Height
+        Progreso.Value = 0
+
+        If ViewProgreso Then
+            Enabled = False
+            Show()
+        End If
+        Application.DoEvents()
+        For PosY As Integer = 0 To Bitmap1.Height - 1
+            For PosX As Integer = 0 To Bitmap1.Width - 1
+                'La linea de union pasa por la mitad de la imagen
+                If Horizontal Then
+                    Primera = PosY < Bitmap1.Height \ 2
+                Else
+                    Primera = PosX < Bitmap1.Width \ 2
+                End If
+                If Primera Then
+                    BitmapResult.SetPixel(PosX, PosY, Bitmap1.GetPixel(PosX, PosY))
+                Else
+                    BitmapResult.SetPixel(PosX, PosY, Bitmap2.GetPixel(PosX, PosY))
+                End If
+            Next
+            If ViewProgreso Then
+                Progreso.Value = Progreso.Value + 1
+                Imagen2.Image = BitmapResult.Clone
+                Imagen2.Refresh()
+            End If
+            Application.DoEvents()
+        Next
+        Image1.Image = BitmapResult.Clone
+        Hide()
+    End Sub
+
+    ''' <summary>
     ''' Stretches to X × Y without keeping the aspect ratio; the result also replaces Imagen1. If
     ''' the bitmap cannot be created, for example with X or Y of 0 or less, every later line fails
     ''' and is skipped. The return value is then a copy of whatever Imagen1 showed, or Nothing if
@@ -1035,6 +1098,50 @@ Public Class Graficos
                 If ViewProgres Then Progreso.Value = Progreso.Value + 1
             Next
             If ViewProgres Then
+                Imagen2.Image = Bitmap2.Clone
+                Imagen2.Refresh()
+                Application.DoEvents()
+            End If
+        Next
+        Imagen.Image = Bitmap2.Clone
+        Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Colors every pixel with the 256-level gray ramp of GrisAColorRGB, from its ColorAGris gray.
+    ''' </summary>
+    Public Sub ConvertirGrisColorRGB256Colores(ByVal Imagen As PictureBox, Optional ByVal ViewProgres As Boolean = False)
+        On Error Resume Next
+        Dim Bitmap1 As Bitmap
+        Dim Bitmap2 As Bitmap
+        Dim Color As Color = Color.Black
+        Dim Colores(255) As Color
+        ' The ramp is worked out once for each of the 256 grays.
+        For Gris As Integer = 0 To 255
+            Colores(Gris) = GrisAColorRGB(Gris)
+        Next
+        Imagen1.Image = Imagen.Image.Clone
+        Imagen2.Image = Imagen.Image.Clone
+        ''Bitmaps
+        Bitmap1 = New Bitmap(Imagen1.Image)
+        Bitmap2 = New Bitmap(Imagen2.Image)
+        'Barra de progreso
+        Progreso.Minimum = 0
+        Progreso.Maximum = Bitmap1.Height
+        Progreso.Value = 0
+        Enabled = False
+        If ViewProgres Then
+            Show()
+            Application.DoEvents()
+        End If
+        For PosY As Integer = 0 To Bitmap1.Height - 1
+            For PosX As Integer = 0 To Bitmap1.Width - 1
+                'Se lee el color
+                Color = Bitmap1.GetPixel(PosX, PosY)
+                Bitmap2.SetPixel(PosX, PosY, Colores(ColorAGris(Color)))
+            Next
+            If ViewProgres Then
+                Progreso.Value = Progreso.Value + 1
                 Imagen2.Image = Bitmap2.Clone
                 Imagen2.Refresh()
                 Application.DoEvents()
@@ -2313,7 +2420,7 @@ Public Class Graficos
         Hide()
     End Sub
 
-    Public Sub ConvertirNegativo(ByVal Imagen As PictureBox)
+    Public Sub ConvertirNegativo(ByVal Imagen As PictureBox, Optional ByVal Rojo As Boolean = True, Optional ByVal Verde As Boolean = True, Optional ByVal Azul As Boolean = True)
         'Convierte una imagen en posito a negativo
         On Error Resume Next
         Dim Bitmap1 As Bitmap
@@ -2337,9 +2444,9 @@ Public Class Graficos
             For PosX As Integer = 0 To Bitmap1.Width - 1
                 'Se Lee el color 
                 Color = Bitmap1.GetPixel(PosX, PosY)
-                ' Each channel becomes 255 minus itself, so applying this twice restores the
-                ' colors. Alpha is 255 either way.
-                Color = Color.FromArgb(255 - Color.R, 255 - Color.G, 255 - Color.B)
+                ' Each flagged channel becomes 255 minus itself, so applying this twice restores
+                ' the colors; the others stay. Alpha is 255 either way.
+                Color = Color.FromArgb(If(Rojo, 255 - Color.R, Color.R), If(Verde, 255 - Color.G, Color.G), If(Azul, 255 - Color.B, Color.B))
                 'Se Traspasan los datos
                 Bitmap2.SetPixel(PosX, PosY, Color)
                 'Se incrementa la Barra de Progreso
@@ -2347,6 +2454,49 @@ Public Class Graficos
             Next
             'Para no traspasoar todos los puntos sin que el usuario lo vea una lineas de puntos
             '  por cada canto acabada la linea
+            Imagen2.Image = Bitmap2.Clone
+            Imagen2.Refresh()
+            Application.DoEvents()
+        Next
+        Imagen.Image = Bitmap2.Clone
+        Hide()
+    End Sub
+
+    ''' <summary>
+    ''' Inverts the HSL lightness of every pixel, L becoming 1 - L with hue and saturation kept:
+    ''' white and black swap, grays mirror and a pure color (L = 0.5) stays.
+    ''' </summary>
+    Public Sub ConvertirNegativoBlancosYNegros(ByVal Imagen As PictureBox)
+        On Error Resume Next
+        Dim Bitmap1 As Bitmap
+        Dim Bitmap2 As Bitmap
+        Dim Color As Color = Color.Black
+        Dim ValorHSL As HSL
+        Dim ValorRGB As RGB
+        Imagen1.Image = Imagen.Image.Clone
+        Imagen2.Image = Imagen.Image.Clone
+        'Bitmaps
+        Bitmap1 = New Bitmap(Imagen1.Image)
+        Bitmap2 = New Bitmap(Imagen2.Image)
+        'Barra de progreso
+        Progreso.Minimum = 0
+        Progreso.Maximum = Bitmap1.Height
+        Progreso.Value = 0
+        Enabled = False
+        Show()
+        Application.DoEvents()
+        For PosY As Integer = 0 To Bitmap1.Height - 1
+            For PosX As Integer = 0 To Bitmap1.Width - 1
+                'Se lee el color y se invierte su iluminación
+                Color = Bitmap1.GetPixel(PosX, PosY)
+                ValorHSL = RGBToHSLNew(New RGB(Color.R, Color.G, Color.B))
+                ValorHSL.L = 1 - ValorHSL.L
+                ValorRGB = HSLToRGBNew(ValorHSL)
+                'Se Traspasan los datos
+                Bitmap2.SetPixel(PosX, PosY, Color.FromArgb(ValorRGB.R, ValorRGB.G, ValorRGB.B))
+            Next
+            'Se Actualiza la Barra de Progreso y la imagen
+            Progreso.Value = Progreso.Value + 1
             Imagen2.Image = Bitmap2.Clone
             Imagen2.Refresh()
             Application.DoEvents()
@@ -3070,7 +3220,7 @@ Public Class Graficos
         Hide()
     End Sub
 
-    Public Sub CrearMarcoVentana(ByVal Imagen As PictureBox, ByVal UnColordeMarco As Color)
+    Public Sub CrearMarcoVentana(ByVal Imagen As PictureBox, ByVal UnColordeMarco As Color, ByVal Horizontal As Boolean, ByVal Vertical As Boolean)
         On Error Resume Next
         Dim Bitmap1 As Bitmap
         Dim Bitmap2 As Bitmap
@@ -3117,10 +3267,10 @@ Public Class Graficos
                 Dim ColorBlue As Integer = CInt(Color.B.ToString)
 
                 '  Se comprueban las condiciones de dibujo
-                If (PosY >= 0 And PosY < GroseMarco) Or (PosY >= Alto - GroseMarco And PosY < Alto) Then
+                If Horizontal And ((PosY >= 0 And PosY < GroseMarco) Or (PosY >= Alto - GroseMarco And PosY < Alto)) Then
                     'A lo largo del eje de Y
                     Color = UnColordeMarco
-                ElseIf (PosX >= 0 And PosX < GroseMarco) Or (PosX >= Ancho - GroseMarco And PosX < Ancho) Then
+                ElseIf Vertical And ((PosX >= 0 And PosX < GroseMarco) Or (PosX >= Ancho - GroseMarco And PosX < Ancho)) Then
                     'A lo largo del eje de X
                     Color = UnColordeMarco
                 Else
@@ -3487,6 +3637,24 @@ Public Class Graficos
             {New Single() {0.333, 0.333, 0.333, 0, 0},
             New Single() {0.333, 0.333, 0.333, 0, 0},
             New Single() {0.333, 0.333, 0.333, 0, 0},
+            New Single() {0, 0, 0, 1, 0},
+            New Single() {0, 0, 0, 0, 1}})
+        Dim BmpIn As Bitmap = New Bitmap(Imagen.Image)
+        Dim attributes As ImageAttributes = New ImageAttributes()
+        attributes.SetColorMatrix(colorMatrix)
+        Using g As Graphics = Graphics.FromImage(BmpIn)
+            g.DrawImage(BmpIn, New Rectangle(0, 0, BmpIn.Width, BmpIn.Height), 0, 0, BmpIn.Width, BmpIn.Height, GraphicsUnit.Pixel, attributes)
+        End Using
+        Imagen.Image = BmpIn
+    End Sub
+
+    Public Sub ConvertirColorAGrisDePol(ByVal Imagen As PictureBox)
+        On Error Resume Next
+        ' Gray = 0.25 R + 0.5 G + 0.125 B; the weights sum to 0.875, so white gives 223.
+        Dim colorMatrix As ColorMatrix = New ColorMatrix(New Single()() _
+            {New Single() {0.25, 0.25, 0.25, 0, 0},
+            New Single() {0.5, 0.5, 0.5, 0, 0},
+            New Single() {0.125, 0.125, 0.125, 0, 0},
             New Single() {0, 0, 0, 1, 0},
             New Single() {0, 0, 0, 0, 1}})
         Dim BmpIn As Bitmap = New Bitmap(Imagen.Image)
