@@ -1,3 +1,6 @@
+' The windows share one display and one message loop, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Answers the modal windows that the program opens while a test runs one of its jobs.
 Module Dialogos
 
@@ -57,4 +60,34 @@ Module Dialogos
     Public Function Pixel(ByVal Caja As PictureBox, ByVal X As Integer, ByVal Y As Integer) As Color
         Return New Bitmap(Caja.Image).GetPixel(X, Y)
     End Function
+
+    ' "r,g,b" of each pixel asked for, joined by spaces.
+    Public Function Pixeles(ByVal Caja As PictureBox, ParamArray Puntos As Point()) As String
+        Dim Bmp As New Bitmap(Caja.Image)
+        Return String.Join(" ", Puntos.Select(Function(P) Bmp.GetPixel(P.X, P.Y)).Select(Function(C) C.R & "," & C.G & "," & C.B))
+    End Function
+
+    ' An 8x6 picture in four blocks: (200,100,50) top left, gray 100 bottom left, blue top right
+    ' and white bottom right.
+    Public Function Cuadros() As String
+        Return Imagen("cuadros.png", 8, 6, Function(X, Y) If(X < 4, If(Y < 3, Color.FromArgb(200, 100, 50), Color.FromArgb(100, 100, 100)), If(Y < 3, Color.Blue, Color.White)))
+    End Function
+
+    ' The main window with the picture at Ruta loaded, as Archivo > Abrir leaves it.
+    Public Function Ventana(ByVal Ruta As String) As Form1
+        Dim Nueva As New Form1
+        Nueva.Show()
+        Nueva.CargaelArchivo(Ruta)
+        Return Nueva
+    End Function
+
+    Public Function Menu(ByVal Ventana As Form1, ByVal Nombre As String) As ToolStripMenuItem
+        Return GetType(Form1).GetProperty(Nombre, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Ventana)
+    End Function
+
+    ' Moves a slider as the user does, raising its Scroll event.
+    Public Sub Mover(ByVal Barra As TrackBar, ByVal Valor As Integer)
+        Barra.Value = Valor
+        GetType(TrackBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Barra, {EventArgs.Empty})
+    End Sub
 End Module
