@@ -414,12 +414,12 @@ Partial Public Class Form1
 
         ' Maps control coordinates to image pixels, assuming the image is stretched to fill the
         ' control. Example: an 800 pixel wide image in a 400 pixel box gives factor 2, so mouse X
-        ' = 100 reads pixel 200.
+        ' = 100 reads pixel 200. Fix keeps the last column and row inside the picture.
         Dim AnchoDivisionFija As Double = ImagenUsuario.Image.Width / ImagenUsuario.Width
         Dim AltoDivisionFija As Double = ImagenUsuario.Image.Height / ImagenUsuario.Height
 
-        PosicionIzquierda = e.X * AnchoDivisionFija
-        PosicionArriba = e.Y * AltoDivisionFija
+        PosicionIzquierda = Fix(e.X * AnchoDivisionFija)
+        PosicionArriba = Fix(e.Y * AltoDivisionFija)
     End Sub
 
     Private Sub ImagenUsuario_MouseClick(sender As Object, e As MouseEventArgs)
