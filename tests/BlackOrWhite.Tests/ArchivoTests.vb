@@ -32,7 +32,7 @@ Public Class ArchivoTests
     <Fact>
     Public Sub ReabrirDescartaLosCambios()
         Using Principal As Form1 = Ventana(Rojo())
-            Principal.MenuNegativoNormal.PerformClick()
+            Responder(Sub() Principal.MenuNegativoNormal.PerformClick())
             Principal.MenuReabrirArchivo.PerformClick()
             Assert.Equal("255,0,0", Pixeles(Principal.ImagenUsuario, New Point(5, 5)))
         End Using
@@ -80,7 +80,7 @@ Public Class ArchivoTests
     Public Sub GuardarComoEscribeElArchivoYLoReabre()
         Dim Nueva As String = IO.Path.Combine(IO.Path.GetDirectoryName(Rojo()), "negativo.png")
         Using Principal As Form1 = Ventana(Rojo())
-            Principal.MenuNegativoNormal.PerformClick()
+            Responder(Sub() Principal.MenuNegativoNormal.PerformClick())
             Responder(Sub() Principal.MenuGuardarComo.PerformClick(), Archivo(Nueva))
             Assert.Equal("Black Or White Versión: 30.0 (negativo.png)", Principal.Text)
             Assert.Equal(New IO.FileInfo(Nueva).Length & " Bytes.", Principal.PropiedadFileSizeLen.Text)

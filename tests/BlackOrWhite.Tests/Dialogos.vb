@@ -5,10 +5,11 @@
 Module Dialogos
 
     ' Runs Accion; each modal window that opens meanwhile is handed, in turn, to the next answer.
+    ' The running timer also keeps Mono's DoEvents from waiting for a window event in the filters.
     Public Sub Responder(ByVal Accion As Action, ParamArray Respuestas As Action(Of Form)())
         ' A window that no answer expects is closed, so that the test fails instead of waiting.
         Dim Siguiente As Integer = 0
-        Dim Reloj As New Timer With {.Interval = 150}
+        Dim Reloj As New Timer With {.Interval = 20}
         AddHandler Reloj.Tick, Sub()
                                    For Each Ventana As Form In Application.OpenForms
                                        If Ventana.Modal AndAlso Ventana.Visible Then
