@@ -265,6 +265,7 @@ Partial Class CambioSuperFiltro
         ' 
         ' Canceelar
         ' 
+        Canceelar.DialogResult = DialogResult.Cancel
         Canceelar.Location = New Point(431, 394)
         Canceelar.Name = "Canceelar"
         Canceelar.Size = New Size(134, 44)
@@ -274,6 +275,7 @@ Partial Class CambioSuperFiltro
         ' 
         ' Aceptar
         ' 
+        Aceptar.DialogResult = DialogResult.OK
         Aceptar.Location = New Point(678, 394)
         Aceptar.Name = "Aceptar"
         Aceptar.Size = New Size(134, 44)

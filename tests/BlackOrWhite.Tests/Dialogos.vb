@@ -11,7 +11,7 @@ Module Dialogos
         Dim Siguiente As Integer = 0
         Dim Reloj As New Timer With {.Interval = 20}
         AddHandler Reloj.Tick, Sub()
-                                   For Each Ventana As Form In Application.OpenForms
+                                   For Each Ventana As Form In Windows.Forms.Application.OpenForms
                                        If Ventana.Modal AndAlso Ventana.Visible Then
                                            Siguiente += 1
                                            If Siguiente > Respuestas.Length Then Ventana.Close() Else Respuestas(Siguiente - 1)(Ventana)

@@ -52,6 +52,8 @@ Public Class DialogosTests
             Assert.Equal("200,148,164", Pixeles(Principal.ImagenUsuario, New Point(0, 0)))
             Responder(Sub() Principal.MenuConvertirEscalaDeGrisesEnColor.PerformClick(), Sub(Caja) CType(Caja, CambioSuperFiltro).Canceelar.PerformClick())
             Assert.Equal("200,148,164", Pixeles(Principal.ImagenUsuario, New Point(0, 0)))
+            ' The dialog's end gives the main window back.
+            Assert.True(Principal.Enabled)
         End Using
     End Sub
 
