@@ -15,8 +15,8 @@ Public NotInheritable Class Clipboard
     End Function
 
     Public Shared Function GetImage() As Image
-        Using Datos As New IO.MemoryStream(IO.File.ReadAllBytes(Archivo))
-            Return New Bitmap(Image.FromStream(Datos))
+        Using Datos As New IO.MemoryStream(IO.File.ReadAllBytes(Archivo)), Leida As Image = Image.FromStream(Datos)
+            Return New Bitmap(Leida)
         End Using
     End Function
 End Class

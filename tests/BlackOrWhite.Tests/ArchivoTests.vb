@@ -156,6 +156,7 @@ Public Class ArchivoTests
             Assert.StartsWith("Tono: 240 Azules" & vbNewLine & "Iluminación:" & vbNewLine & 0.5F, Principal.PropiedadHSL.Text)
         End Using
     End Sub
+
     ' Paint is the stand-in in stubs/, found on PATH as the start command puts it there.
     <Fact>
     Public Sub PaintRecibeElArchivoAbiertoYSinArchivoNoSeAbre()
@@ -173,12 +174,11 @@ Public Class ArchivoTests
             Principal.CargaelArchivo(IO.Path.Combine(Temporal, "rojo.png"))
             Principal.MenuAbrirconPaint.PerformClick()
         End Using
-        Dim Lineas As String() = {}
         For Espera As Integer = 1 To 100
-            If IO.File.Exists(Registro) Then Lineas = IO.File.ReadAllLines(Registro)
-            If Lineas.Length >= 2 Then Exit For
+            If IO.File.Exists(Registro) AndAlso IO.File.ReadAllLines(Registro).Length >= 2 Then Exit For
             Threading.Thread.Sleep(100)
         Next
+        ' A while longer, so that a Paint started with no file open would have written its line too.
         Threading.Thread.Sleep(500)
         Assert.Equal({"mspaint.exe (stand-in) asked to open: " & IO.Path.Combine(Temporal, "rojo.png"), "mspaint.exe (stand-in) asked to open: nothing"}, IO.File.ReadAllLines(Registro).OrderBy(Function(L) L))
     End Sub
