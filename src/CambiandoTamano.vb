@@ -95,6 +95,8 @@ Public Class CambiandoTamano
 
     Private Sub NuevoAncho_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NuevoAncho.KeyUp
         On Error Resume Next
+        ' With "Height Auto" unchecked the height is the one the user typed.
+        If Opciones3.Checked = False Then Exit Sub
 
         If Opciones1.Checked = True Then
             ' In percent mode the height takes the same percentage as the width.

@@ -14,8 +14,10 @@ Public Class CambiarBalanceColores
         Dim Procesar As New Graficos
         ' The preview is rebuilt from the untouched original on every change, so slider effects
         ' never stack, and it works on a 360 by 360 copy.
+        ImagenTemporal.Image.Dispose()
         ImagenTemporal.Image = Procesar.CambiarTamano(ImagenOriginal.Image, 360, 360)
         Procesar.AclararImagen(ImagenTemporal, PropiedadBalance1.Value, PropiedadBalance2.Value, PropiedadBalance3.Value, False)
+        ImagenUsuario.Image.Dispose()
         ImagenUsuario.Image = ImagenTemporal.Image.Clone
         Procesar.Close()
     End Function
@@ -27,6 +29,7 @@ Public Class CambiarBalanceColores
         ImagenTemporal.Image = Procesar.CambiarTamano(ImagenOriginal.Image, 360, 360)
         ImagenUsuario.Image = ImagenTemporal.Image.Clone
 
+        SeCancelo = True
         Me.ShowDialog()
 
         ' SeCancelo starts True, so closing the window any other way leaves Imagen unchanged and
@@ -34,7 +37,7 @@ Public Class CambiarBalanceColores
         If SeCancelo = False Then
             Procesar.AclararImagen(ImagenOriginal, PropiedadBalance1.Value, PropiedadBalance2.Value, PropiedadBalance3.Value, True)
             Imagen.Image = ImagenOriginal.Image.Clone
-            DameImagenBalanceada = True
+            DameImagenBalanceada = (Err.Number = 0)
         End If
 
         Procesar.Close()

@@ -10,6 +10,7 @@ Public Class CambiarHSL
         Dim TonoNuevo As Integer, LNuevo As Single, SNuevo As Single
         ' The preview is rebuilt from the hidden original every time, so slider moves never stack
         ' on an already shifted image.
+        ImagenTemporal.Image.Dispose()
         ImagenTemporal.Image = Graf.CambiarTamano(ImagenOriginal.Image, 360, 360)
         TonoNuevo = PropiedadTono.Value
         ' The slider runs from -100 to 100, so this gives -1 to 1; for example 50 becomes 0.5.
@@ -18,6 +19,7 @@ Public Class CambiarHSL
         SNuevo = PropiedadS.Value / 100
         If SNuevo > 1 Then SNuevo = 1
         Graf.CambiarHSL(ImagenTemporal, TonoNuevo, LNuevo, SNuevo, False)
+        ImagenUsuario.Image.Dispose()
         ImagenUsuario.Image = ImagenTemporal.Image.Clone
 
         Graf.Close()
@@ -36,6 +38,8 @@ Public Class CambiarHSL
         ImagenOriginal.Image = Imagen.Image.Clone
         ImagenTemporal.Image = Graf.CambiarTamano(ImagenOriginal.Image, 360, 360)
         ImagenUsuario.Image = ImagenTemporal.Image.Clone
+        ' Only an Aceptar in this showing applies the shift, also when the dialog is shown again.
+        SeCancelo = True
         Me.ShowDialog()
         ' Se comprueba si ha pulsado Aceptar o Cancelar
         If SeCancelo = False Then
@@ -45,7 +49,7 @@ Public Class CambiarHSL
             SNuevo = PropiedadS.Value / 100
             If LNuevo > 1 Then LNuevo = 1
             Graf.CambiarHSL(Imagen, TonoNuevo, LNuevo, SNuevo, True)
-            DameValoresHSL = True
+            DameValoresHSL = (Imagen.Image IsNot Nothing)
         End If
         Graf.Close()
     End Function

@@ -8,6 +8,7 @@ Public Class CambioSuperFiltro
         Dim graficador As New Graficos
         ' Previews are filtered on a 360x360 copy, so the caller's picture is filtered only once,
         ' at full size, on accept.
+        ImagenTemporal.Image.Dispose()
         ImagenTemporal.Image = graficador.CambiarTamano(ImagenOriginal.Image, 360, 360)
         Imagen1.Image = ImagenTemporal.Image
         Imagen2.Image = ImagenTemporal.Image
@@ -19,6 +20,7 @@ Public Class CambioSuperFiltro
         graficador.AclararImagenSpecial(Imagen3, 0, 0, 0, 0, 0, 0, Convert.ToInt32(GrisImagen3Inicio.Value), Convert.ToInt32(GrisImagen3Limite.Value), PropiedadColorImagen3.Value, False)
         ImagenUsuario.Image = ImagenTemporal.Image
         graficador.AclararImagenSpecial(ImagenUsuario, Convert.ToInt32(GrisImagen1Inicio.Value), Convert.ToInt32(GrisImagen1Limite.Value), PropiedadColorImagen1.Value, Convert.ToInt32(GrisImagen2Inicio.Value), Convert.ToInt32(GrisImagen2Limite.Value), PropiedadColorImagen2.Value, Convert.ToInt32(GrisImagen3Inicio.Value), Convert.ToInt32(GrisImagen3Limite.Value), PropiedadColorImagen3.Value, False)
+        graficador.Close()
     End Sub
     Public Function DameImagenSuperFiltro(ByRef Imagen As PictureBox) As Boolean
         Dim SeRealizo As Boolean = False
@@ -28,15 +30,16 @@ Public Class CambioSuperFiltro
         Refresca()
         ' Hide in the button handlers ends ShowDialog but keeps the form, so the control values
         ' can still be read below.
+        SeCancelo = True
         ShowDialog()
         If SeCancelo = False Then
             Dim graficador As New Graficos
             ' Same nine values as the combined preview, but with True as the last argument.
             graficador.AclararImagenSpecial(Imagen, Convert.ToInt32(GrisImagen1Inicio.Value), Convert.ToInt32(GrisImagen1Limite.Value), PropiedadColorImagen1.Value, Convert.ToInt32(GrisImagen2Inicio.Value), Convert.ToInt32(GrisImagen2Limite.Value), PropiedadColorImagen2.Value, Convert.ToInt32(GrisImagen3Inicio.Value), Convert.ToInt32(GrisImagen3Limite.Value), PropiedadColorImagen3.Value, True)
-            SeRealizo = True
+            SeRealizo = (Imagen.Image IsNot Nothing)
             graficador.Close()
         End If
-        ' True only when Aceptar closed the dialog.
+        ' True only when Aceptar closed the dialog and there was a picture to filter.
         Return SeRealizo
     End Function
 

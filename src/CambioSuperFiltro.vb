@@ -12,6 +12,7 @@ Public Class CambioSuperFiltro
         ' Each refresh starts from a 360 by 360 copy of the hidden ImagenOriginal, so the previews
         ' never build on an earlier preview's result. Because of On Error Resume Next, a failing
         ' step, such as having no image loaded yet, is skipped and the rest still run.
+        ImagenTemporal.Image.Dispose()
         ImagenTemporal.Image = H.CambiarTamano(ImagenOriginal.Image, 360, 360)
         Imagen1.Image = ImagenTemporal.Image
         Imagen2.Image = ImagenTemporal.Image
@@ -27,10 +28,11 @@ Public Class CambioSuperFiltro
         H.AclararImagenSpecial(ImagenUsuario, Convert.ToInt32(GrisImagen1Inicio.Value), Convert.ToInt32(GrisImagen1Limite.Value), PropiedadColorImagen1.Value,
             Convert.ToInt32(GrisImagen2Inicio.Value), Convert.ToInt32(GrisImagen2Limite.Value), PropiedadColorImagen2.Value,
             Convert.ToInt32(GrisImagen3Inicio.Value), Convert.ToInt32(GrisImagen3Limite.Value), PropiedadColorImagen3.Value, False)
+        H.Close()
     End Sub
     ''' <summary>
-    ''' The return value is True only when the user confirmed. In that case the caller's PictureBox
-    ''' is filtered directly.
+    ''' The return value is True only when the user confirmed and there was a picture. In that case
+    ''' the caller's PictureBox is filtered directly.
     ''' </summary>
     Public Function DameImagenSuperFiltro(ByRef Imagen As PictureBox) As Boolean
         DameImagenSuperFiltro = False
@@ -39,13 +41,14 @@ Public Class CambioSuperFiltro
         ImagenOriginal.Image = Imagen.Image.Clone
         Refresca()
         ' This call blocks until Aceptar or Cancelar hides the form, which ends the modal loop.
+        SeCancelo = True
         ShowDialog()
         If SeCancelo = False Then
             Dim H As New Graficos
             ' The full-size image gets all nine values. Its last argument is True, where every
             ' preview passes False.
             H.AclararImagenSpecial(Imagen, Convert.ToInt32(GrisImagen1Inicio.Value), Convert.ToInt32(GrisImagen1Limite.Value), PropiedadColorImagen1.Value, Convert.ToInt32(GrisImagen2Inicio.Value), Convert.ToInt32(GrisImagen2Limite.Value), PropiedadColorImagen2.Value, Convert.ToInt32(GrisImagen3Inicio.Value), Convert.ToInt32(GrisImagen3Limite.Value), PropiedadColorImagen3.Value, True)
-            DameImagenSuperFiltro = True
+            DameImagenSuperFiltro = (Imagen.Image IsNot Nothing)
             H.Close()
         End If
     End Function

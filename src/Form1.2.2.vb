@@ -232,9 +232,11 @@ Partial Public Class Form1
         If Imagen.Image.Width < Izquierda Then Return rDeVuelta
         If Imagen.Image.Height < Arriba Then Return rDeVuelta
         ' Pixels are read from a copy, so the displayed image is not touched.
+        ImagenTemporal.Image.Dispose()
         ImagenTemporal.Image = Imagen.Image.Clone
         Dim ImagenBit As New Bitmap(ImagenTemporal.Image)
         rDeVuelta = ImagenBit.GetPixel(Izquierda, Arriba)
+        ImagenBit.Dispose()
         Return rDeVuelta
     End Function
     ''' <summary>
@@ -316,10 +318,13 @@ Partial Public Class Form1
     End Sub
     Private Sub MenuGuardar_Click(sender As Object, e As EventArgs) Handles MenuGuardar.Click
         On Error Resume Next
-        ' Overwrites the file opened last. With no file open, both calls fail and are skipped, so
-        ' nothing is written.
-        System.IO.File.Delete(ArchivoMaestro)
-        ImagenUsuario.Image.Save(ArchivoMaestro)
+        ' Overwrites the file opened last. The picture is encoded before the file is deleted, so a
+        ' failed save leaves the file as it was, and any failure, with no file open too, is reported.
+        Dim Contenido As New System.IO.MemoryStream
+        ImagenUsuario.Image.Save(Contenido, FormatoDeImagen(ArchivoMaestro))
+        If Err.Number = 0 Then System.IO.File.Delete(ArchivoMaestro)
+        If Err.Number = 0 Then System.IO.File.WriteAllBytes(ArchivoMaestro, Contenido.ToArray)
+        If Err.Number <> 0 Then MsgBox(Err.Description, vbCritical, Err.Number)
     End Sub
     Private Sub MenuConvertirANegativo_Click(sender As Object, e As EventArgs)
         On Error Resume Next

@@ -170,6 +170,20 @@ Partial Public Class Form1
         End If
     End Function
 
+    ''' <summary>
+    ''' The format that the extension names, so that a saved file holds what its name says; any
+    ''' other extension keeps the picture's own format.
+    ''' </summary>
+    Public Function FormatoDeImagen(FilePath As String) As Imaging.ImageFormat
+        FormatoDeImagen = ImagenUsuario.Image.RawFormat
+        Select Case LCase(FileExtension(FilePath))
+            Case "jpg", "jpeg" : FormatoDeImagen = Imaging.ImageFormat.Jpeg
+            Case "bmp" : FormatoDeImagen = Imaging.ImageFormat.Bmp
+            Case "png" : FormatoDeImagen = Imaging.ImageFormat.Png
+            Case "gif" : FormatoDeImagen = Imaging.ImageFormat.Gif
+        End Select
+    End Function
+
     Public Function BytesToShortUnitString(NumBytes As Long) As String
         On Error Resume Next
 
@@ -240,9 +254,15 @@ Partial Public Class Form1
             PropiedadAnchoYAlto.Text = ImagenUsuario.Image.Width & "x" & ImagenUsuario.Image.Height
             PropiedadFileSizeLen.Text = "0 Bytes"
         Else
+            ' The picture is loaded first: a file that can't be read is reported, and the window
+            ' keeps its picture, file and title.
+            ImagenUsuario.Load(FilePath)
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
+                Exit Sub
+            End If
             ArchivoMaestro = FilePath
             NombredelArchivoMaestro = GetFileName(FilePath)
-            ImagenUsuario.Load(FilePath)
             Me.Text = "Black Or White Versión: 30.0" + " (" + NombredelArchivoMaestro + ")"
             PropiedadAnchoYAlto.Text = ImagenUsuario.Image.Width & "x" & ImagenUsuario.Image.Height
             PropiedadFileSizeLen.Text = BytesToShortUnitString(GetFileSize(FilePath))
@@ -269,10 +289,12 @@ Partial Public Class Form1
         End If
 
         ' The pixel is read from a copy, so the displayed image is not changed.
+        ImagenTemporal.Image.Dispose()
         ImagenTemporal.Image = CType(Imagen.Image.Clone, Image)
         Dim BMP = New Bitmap(ImagenTemporal.Image)
 
         ColorPixel = BMP.GetPixel(Izquierda, Arriba)
+        BMP.Dispose()
 
         Return ColorPixel
     End Function
@@ -347,7 +369,7 @@ Partial Public Class Form1
         If DialogoAbrirArchivo.ShowDialog() = DialogResult.OK Then
             ' Err is cleared first so the check below reflects only the Save call.
             Err.Clear()
-            ImagenUsuario.Image.Save(DialogoAbrirArchivo.FileName)
+            ImagenUsuario.Image.Save(DialogoAbrirArchivo.FileName, FormatoDeImagen(DialogoAbrirArchivo.FileName))
             If Err.Number = 0 Then
                 ' Reloading from the new path makes ArchivoMaestro, the title and the size refer
                 ' to the saved file.
@@ -361,8 +383,13 @@ Partial Public Class Form1
 
     Private Sub MenuGuardar_Click(sender As Object, e As EventArgs) Handles MenuGuardar.Click
         On Error Resume Next
-        IO.File.Delete(ArchivoMaestro)
-        ImagenUsuario.Image.Save(ArchivoMaestro)
+        ' The picture is encoded before the file is deleted, so a failed save leaves the file as
+        ' it was, and any failure, with no file open too, is reported.
+        Dim Contenido As New IO.MemoryStream
+        ImagenUsuario.Image.Save(Contenido, FormatoDeImagen(ArchivoMaestro))
+        If Err.Number = 0 Then IO.File.Delete(ArchivoMaestro)
+        If Err.Number = 0 Then IO.File.WriteAllBytes(ArchivoMaestro, Contenido.ToArray)
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
     End Sub
 
     Private Sub MenuConvertirANegativo_Click(sender As Object, e As EventArgs)

@@ -299,6 +299,7 @@ Partial Public Class Form1
         Dim g As New Acercade
         g.ShowDialog()
         g.Close()
+        g.Dispose()
     End Sub
 
     Private Sub MenuCrearMarco_Click(sender As Object, e As EventArgs) Handles MenuCrearMarco.Click

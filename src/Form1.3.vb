@@ -66,11 +66,15 @@ Partial Public Class Form1
         DialogoAbrir.Title = "Abrir Archivo a Fusionar"
         ' Each extension is a separate filter entry, so the dialog lists one type at a time,
         ' starting with .jpg.
-        DialogoAbrir.Filter = "Archivo de Imagen |*.jpg|Archivo de Imagen |*.jpeg|Archivo de Imagen |*.bmp|"
+        DialogoAbrir.Filter = "Archivo de Imagen |*.jpg|Archivo de Imagen |*.jpeg|Archivo de Imagen |*.bmp"
         If DialogoAbrir.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' SubImagenUsuario holds the second picture. Load replaces whatever it held before,
             ' and the picture stays there after the merge.
             SubImagenUsuario.Load(DialogoAbrir.FileName)
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
+                Exit Sub
+            End If
             Dim CambioExotismo As New Graficos
             CambioExotismo.MezclarImagenes(ImagenUsuario, SubImagenUsuario, True)
             CambioExotismo.Close()
@@ -239,9 +243,13 @@ Partial Public Class Form1
         On Error Resume Next
         Dim DialogoAbrir As New OpenFileDialog
         DialogoAbrir.Title = "Abrir Archivo a Fusionar"
-        DialogoAbrir.Filter = "Archivo de Imagen |*.jpg|Archivo de Imagen |*.jpeg|Archivo de Imagen |*.bmp|"
+        DialogoAbrir.Filter = "Archivo de Imagen |*.jpg|Archivo de Imagen |*.jpeg|Archivo de Imagen |*.bmp"
         If DialogoAbrir.ShowDialog = Windows.Forms.DialogResult.OK Then
             SubImagenUsuario.Load(DialogoAbrir.FileName)
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
+                Exit Sub
+            End If
             Dim CambioExotismo As New Graficos
             CambioExotismo.MezclarImagenes(ImagenUsuario, SubImagenUsuario, True)
             CambioExotismo.Close()
@@ -443,6 +451,7 @@ Partial Public Class Form1
         Dim Информация As New Acercade
         Информация.ShowDialog()
         Информация.Close()
+        Информация.Dispose()
     End Sub
 
     Private Sub MenuCrearMarco_Click(sender As Object, e As EventArgs) Handles MenuCrearMarco.Click
@@ -590,9 +599,13 @@ Partial Public Class Form1
         On Error Resume Next
         Dim DialogoAbrir As New OpenFileDialog
         DialogoAbrir.Title = "Abrir Archivo Para Unir Media Parte"
-        DialogoAbrir.Filter = "Archivo de Imagen |*.jpg|Archivo de Imagen |*.jpeg|Archivo de Imagen |*.bmp|"
+        DialogoAbrir.Filter = "Archivo de Imagen |*.jpg|Archivo de Imagen |*.jpeg|Archivo de Imagen |*.bmp"
         If DialogoAbrir.ShowDialog = Windows.Forms.DialogResult.OK Then
             SubImagenUsuario.Load(DialogoAbrir.FileName)
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
+                Exit Sub
+            End If
             Dim UnirImagenes As New Graficos
             UnirImagenes.UnirImagenesHorizontal(ImagenUsuario, SubImagenUsuario, True)
             UnirImagenes.Close()
@@ -607,9 +620,13 @@ Partial Public Class Form1
         On Error Resume Next
         Dim DialogoAbrir As New OpenFileDialog
         DialogoAbrir.Title = "Abrir Archivo Para Unir Media Parte"
-        DialogoAbrir.Filter = "Archivo de Imagen |*.jpg|Archivo de Imagen |*.jpeg|Archivo de Imagen |*.bmp|"
+        DialogoAbrir.Filter = "Archivo de Imagen |*.jpg|Archivo de Imagen |*.jpeg|Archivo de Imagen |*.bmp"
         If DialogoAbrir.ShowDialog = Windows.Forms.DialogResult.OK Then
             SubImagenUsuario.Load(DialogoAbrir.FileName)
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
+                Exit Sub
+            End If
             Dim UnirImagenes As New Graficos
             UnirImagenes.UnirImagenesVertical(ImagenUsuario, SubImagenUsuario, True)
             UnirImagenes.Close()

@@ -353,6 +353,9 @@ Public Class Graficos
             Dim Image As Image = CambiarTamano(Bitmap, Ancho, Alto)
             G.DrawImage(Image, X_Count, Y_Count)
             G.Save()
+            G.Dispose()
+            Image.Dispose()
+            Bitmap.Dispose()
             ' Rotating by 360 / n after each tile fans the tiles around the canvas center (1000,
             ' 1000) used by RotarArbitraria; n = 12 gives 30°. Tile i is rotated n − i times, so
             ' the first tile turns a full circle and ends where it was drawn.
@@ -622,6 +625,7 @@ Public Class Graficos
 
         Progreso.Minimum = 0
         Progreso.Maximum = Bitmap1.Height * Bitmap1.Width
+        Progreso.Value = 0
 
         If ViewProgreso Then
             Enabled = False
@@ -807,6 +811,8 @@ Public Class Graficos
         Graf.DrawImage(Image, InicioX, InicioY)
         Graf.Save()
         Imagen.Image = Bitmap2.Clone
+        Graf.Dispose()
+        Bitmap2.Dispose()
     End Sub
 
     ''' <summary>
@@ -842,6 +848,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -915,6 +922,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -995,6 +1003,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -1068,6 +1077,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -1165,6 +1175,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -1236,6 +1247,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -1281,6 +1293,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -1325,6 +1338,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -1372,6 +1386,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -1431,6 +1446,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -1497,6 +1513,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -1602,6 +1619,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -2141,6 +2159,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgreso Then Show()
         Application.DoEvents()
@@ -2196,6 +2215,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgreso Then
             Show()
@@ -2268,6 +2288,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgreso Then
             Show()
@@ -2323,6 +2344,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         Show()
         Application.DoEvents()
@@ -2370,6 +2392,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         Show()
         Application.DoEvents()
@@ -2435,6 +2458,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         Show()
         Application.DoEvents()
@@ -2538,6 +2562,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -2676,6 +2701,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()
@@ -2699,14 +2725,14 @@ Public Class Graficos
                 MaximoColor = ToneHColor + 15
                 If MinimoColor < 0 Then MinimoColor = MinimoColor + 360
                 If MaximoColor > 360 Then MaximoColor = MaximoColor - 360
-                ' Both values of ConvertirSoloColor take the same path in this method. Pixels
-                ' whose hue lies inside the ±15° window turn gray. All other pixels go through HSL
+                ' With ConvertirSoloColor True the pixels whose hue lies inside the ±15° window turn
+                ' gray; with False all the other pixels do. The pixels not grayed go through HSL
                 ' and back, or turn white when AislamientoColor is True.
                 If ConvertirSoloColor = False Then
                     'Se intenta buscar el color
                     If MinimoColor >= MaximoColor Then
                         'Conservar
-                        If ValorHSL.H >= MaximoColor And ValorHSL.H <= MinimoColor Then
+                        If Not (ValorHSL.H >= MaximoColor And ValorHSL.H <= MinimoColor) Then
                             'Convertir: Conservar
                             'Miramos el modo por la que el usario desa avislar el color 
                             If AislamientoColor = False Then
@@ -2722,7 +2748,7 @@ Public Class Graficos
                         End If
                     ElseIf MinimoColor < MaximoColor Then
                         'Conservar
-                        If ValorHSL.H >= MinimoColor And ValorHSL.H <= MaximoColor Then
+                        If Not (ValorHSL.H >= MinimoColor And ValorHSL.H <= MaximoColor) Then
                             'Convertir: Grises
                             Color = Color.FromArgb(NewColor, NewColor, NewColor)
                         Else
@@ -2825,6 +2851,7 @@ Public Class Graficos
         Dim LimiteProgres As Integer = Bitmap1.Height * Bitmap1.Width
         Progreso.Minimum = 0
         Progreso.Maximum = LimiteProgres
+        Progreso.Value = 0
         Enabled = False
         If ViewProgres Then
             Show()

@@ -15,6 +15,7 @@ Public Class RotacionArbitraria
 
         ' The preview is always rebuilt from ImagenOriginal, so each slider move rotates the
         ' original by the full angle instead of adding to the previous rotation.
+        ImagenUsuario.Image.Dispose() 'Libera la vista previa anterior antes de reemplazarla.
         ImagenUsuario.Image = O.CambiarTamano(ImagenOriginal.Image, 360, 360) 'Para poder rotar la imagen se debe igualar la altura y anchura de la imagen a rotar.
         O.RotarArbitraria(ImagenUsuario, PropiedadAngulo.Value) 'Hace rotar la matriz y pasa su imagen a la imagen original en pantalla (VQ).
         O.Close() 'Destruye la instancia de la clase creada para manejar los graficos.
@@ -34,6 +35,7 @@ Public Class RotacionArbitraria
         ' Works on a copy, so the caller's image is untouched until the user accepts.
         ImagenOriginal.Image = CType(Imagen.Image.Clone(), Image) 'Hace copia de la imagen original.
         ImagenUsuario.Image = O.CambiarTamano(ImagenOriginal.Image, 360, 360) 'Inicializa la imagen con el zoom en uno.
+        SeCancelo = True 'Solo un Aceptar en esta vez cuenta, tambien si el formulario se vuelve a mostrar.
         ShowDialog() 'Muestra el formulario de rotacion arbitraria al usario.
 
         ' SeCancelo is False only when Aceptar_Click ran during this dialog.
@@ -55,7 +57,7 @@ Public Class RotacionArbitraria
             ' Stretches the rotated square back to the original size, e.g. 800x800 back to
             ' 800x600.
             Imagen.Image = O.CambiarTamano(ImagenUsuario.Image, ImagenOriginal.Image.Width, ImagenOriginal.Image.Height)
-            ok = True 'Indica que el proceso se realizo exitosamente.
+            ok = (Err.Number = 0) 'Indica si el proceso se realizo exitosamente; sin imagen falla y queda False.
         End If
 
         O.Close() 'Destruye la instancia de la clase creada para manejar los graficos.

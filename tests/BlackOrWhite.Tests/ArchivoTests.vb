@@ -15,6 +15,12 @@ Public Class ArchivoTests
             Assert.Equal("30x20", Principal.PropiedadAnchoYAlto.Text)
             Assert.Equal(New IO.FileInfo(Ruta).Length & " Bytes.", Principal.PropiedadFileSizeLen.Text)
             Assert.Equal("255,0,0", Pixeles(Principal.ImagenUsuario, New Point(5, 5)))
+            ' A file that can't be read as a picture is reported; the window keeps its picture and file.
+            Dim Rota As String = IO.Path.Combine(IO.Path.GetDirectoryName(Ruta), "rota.png")
+            IO.File.WriteAllText(Rota, "no es una imagen")
+            Responder(Sub() Principal.MenuAbrirArchivo.PerformClick(), Archivo(Rota), Boton("OK"))
+            Assert.Equal("Black Or White Versión: 30.0 (rojo.png)", Principal.Text)
+            Assert.Equal("255,0,0", Pixeles(Principal.ImagenUsuario, New Point(5, 5)))
         End Using
     End Sub
 
@@ -88,6 +94,10 @@ Public Class ArchivoTests
                 Assert.Equal(Color.Cyan.ToArgb, Guardada.GetPixel(5, 5).ToArgb)
             End Using
             Assert.False(Principal.MenuGuardar.Enabled)
+            ' The extension chosen sets the format written.
+            Dim Mapa As String = IO.Path.ChangeExtension(Nueva, ".bmp")
+            Responder(Sub() Principal.MenuGuardarComo.PerformClick(), Archivo(Mapa))
+            Assert.Equal("BM", IO.File.ReadAllText(Mapa).Substring(0, 2))
         End Using
     End Sub
 

@@ -34,6 +34,16 @@ Public Class DialogosTests
         End Using
     End Sub
 
+    ' Without ConvertirSoloColor the chosen hue is kept and all the rest turns gray.
+    <Fact>
+    Public Sub FueraDelColorElegidoTodoPasaAGris()
+        Using Filtro As New Graficos
+            Dim Caja As New PictureBox With {.Image = New Bitmap(RojoYVerde())}
+            Filtro.ConvertirUnColorRGBAGrises(Caja, 0, False, False, False)
+            Assert.Equal("255,0,0 150,150,150", Pixeles(Caja, New Point(0, 0), New Point(19, 9)))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ColorizacionPersonalizadaSigueLosControlesYSoloAceptarLaAplica()
         Dim Previa As String = Nothing
@@ -78,6 +88,17 @@ Public Class DialogosTests
                                                                           End Sub)
             Assert.Equal("0,255,0 0,0,255", Pixeles(Principal.ImagenUsuario, New Point(0, 0), New Point(19, 9)))
         End Using
+        ' Shown again after an Aceptar and closed from its title bar, the dialog changes nothing.
+        Dim Reusado As New CambiarHSL
+        Dim Foto As New PictureBox With {.Image = New Bitmap(RojoYVerde())}
+        Dim Hecho As Boolean
+        Responder(Sub() Reusado.DameValoresHSL(Foto, 0, 0, 0), Sub(Caja)
+                                                                   Mover(Reusado.PropiedadTono, 120)
+                                                                   Reusado.Aceptar.PerformClick()
+                                                               End Sub)
+        Responder(Sub() Hecho = Reusado.DameValoresHSL(Foto, 0, 0, 0), Sub(Caja) Caja.Close())
+        Assert.False(Hecho)
+        Assert.Equal("0,255,0", Pixeles(Foto, New Point(0, 0)))
     End Sub
 
     <Fact>
@@ -122,6 +143,12 @@ Public Class DialogosTests
                                                                            End Sub)
             Assert.Equal("0,255,0 255,0,0", Pixeles(Principal.ImagenUsuario, New Point(1, 5), New Point(18, 5)))
         End Using
+        ' With no picture, Aceptar reports that nothing was rotated.
+        Dim Vacia As New PictureBox
+        Dim Hecha As Boolean = True
+        Responder(Sub() Hecha = New RotacionArbitraria().DameRotacion(Vacia), Sub(Caja) CType(Caja, RotacionArbitraria).Aceptar.PerformClick())
+        Assert.False(Hecha)
+        Assert.Null(Vacia.Image)
     End Sub
 
     ' Typing in the width box raises KeyUp, which fills in the height as the dialog's mode says.
