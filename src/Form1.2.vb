@@ -177,10 +177,14 @@ Partial Public Class Form1
     Public Function FormatoDeImagen(FilePath As String) As Imaging.ImageFormat
         FormatoDeImagen = ImagenUsuario.Image.RawFormat
         Select Case LCase(FileExtension(FilePath))
-            Case "jpg", "jpeg" : FormatoDeImagen = Imaging.ImageFormat.Jpeg
-            Case "bmp" : FormatoDeImagen = Imaging.ImageFormat.Bmp
-            Case "png" : FormatoDeImagen = Imaging.ImageFormat.Png
-            Case "gif" : FormatoDeImagen = Imaging.ImageFormat.Gif
+            Case "jpg", "jpeg"
+                FormatoDeImagen = Imaging.ImageFormat.Jpeg
+            Case "bmp"
+                FormatoDeImagen = Imaging.ImageFormat.Bmp
+            Case "png"
+                FormatoDeImagen = Imaging.ImageFormat.Png
+            Case "gif"
+                FormatoDeImagen = Imaging.ImageFormat.Gif
         End Select
     End Function
 
