@@ -460,7 +460,7 @@ Partial Public Class Form1
         On Error Resume Next
 
         Dim ElColor As Color = DimeColorRGB
-        Dim myRgb As RGB = New RGB(CByte(ElColor.R.ToString()), CByte(ElColor.G.ToString()), CByte(ElColor.B.ToString()))
+        Dim myRgb As RGB = New RGB(ElColor.R, ElColor.G, ElColor.B)
         Dim myHsl As HSL = RGBToHSLNew(myRgb)
 
         DimeColoresBase = Nothing
@@ -492,7 +492,7 @@ Partial Public Class Form1
         ' Uses the position stored by the last MouseMove, not the coordinates of this event.
         ElColor = GetPixelColorIntoImage(ImagenUsuario, PosicionIzquierda, PosicionArriba)
 
-        Dim myRgb As RGB = New RGB(CByte(ElColor.R.ToString()), CByte(ElColor.G.ToString()), CByte(ElColor.B.ToString()))
+        Dim myRgb As RGB = New RGB(ElColor.R, ElColor.G, ElColor.B)
         Dim myHsl As HSL = RGBToHSLNew(myRgb)
 
         Dim ColorBase As String = DimeColoresBase(ElColor)

@@ -635,13 +635,13 @@ Public Class Graficos
         For PosY As Integer = 0 To Bitmap1.Height - 1
             For PosX As Integer = 0 To Bitmap1.Width - 1
                 Lec1 = Bitmap1.GetPixel(PosX, PosY)
-                Dim R1 As Integer = Lec1.R.ToString
-                Dim G1 As Integer = Lec1.G.ToString
-                Dim B1 As Integer = Lec1.B.ToString
+                Dim R1 As Integer = Lec1.R
+                Dim G1 As Integer = Lec1.G
+                Dim B1 As Integer = Lec1.B
                 Lec1 = Bitmap2.GetPixel(PosX, PosY)
-                Dim R2 As Integer = Lec1.R.ToString
-                Dim G2 As Integer = Lec1.G.ToString
-                Dim B2 As Integer = Lec1.B.ToString
+                Dim R2 As Integer = Lec1.R
+                Dim G2 As Integer = Lec1.G
+                Dim B2 As Integer = Lec1.B
                 Dim RedTone As Integer = 0
                 Dim GreenTone As Integer = 0
                 Dim BlueTone As Integer = 0
@@ -1094,9 +1094,9 @@ Public Class Graficos
                 ' Each channel becomes (c + 1) × k − 1, with k = 2 for red, 4/3 for green and 4
                 ' for blue. Red reaches 255 at 127, green at 191 and blue at 63. Higher inputs
                 ' clip in the clamp below. Red 63 gives 127.
-                ColorRed = CInt((CInt(CDbl(Color.R.ToString) + 1) * 256 / 128) - 1)
-                ColorGreen = CInt((CInt(CDbl(Color.G.ToString) + 1) * 256 / 192) - 1)
-                ColorBlue = CInt((CInt(CDbl(Color.B.ToString) + 1) * 256 / 64) - 1)
+                ColorRed = CInt(((Color.R + 1) * 256 / 128) - 1)
+                ColorGreen = CInt(((Color.G + 1) * 256 / 192) - 1)
+                ColorBlue = CInt(((Color.B + 1) * 256 / 64) - 1)
                 If ColorRed < 0 Then ColorRed = 0
                 If ColorGreen < 0 Then ColorGreen = 0
                 If ColorBlue < 0 Then ColorBlue = 0
@@ -2572,11 +2572,11 @@ Public Class Graficos
             For PosX As Integer = 0 To Bitmap1.Width - 1
                 'Se lee el color
                 Color = Bitmap1.GetPixel(PosX, PosY)
-                ValorRGB = New RGB(CByte(Color.R.ToString), CByte(Color.G.ToString), CByte(Color.B.ToString))
+                ValorRGB = New RGB(Color.R, Color.G, Color.B)
                 'Se pasa a HSL
                 ValorHSL = RGBToHSLNew(ValorRGB)
                 'Se pasa los valores de color a un entero
-                Dim NewColor As Integer = CByte(Color.R.ToString) * 0.299 + CByte(Color.G.ToString) * 0.587 + CByte(Color.B.ToString) * 0.114
+                Dim NewColor As Integer = Color.R * 0.299 + Color.G * 0.587 + Color.B * 0.114
                 ' This is the luma gray used when a pixel is grayed. The Double is rounded on
                 ' assignment: (255, 0, 0) gives 76.
                 Dim MinimoColor As Integer
@@ -2711,11 +2711,11 @@ Public Class Graficos
             For PosX As Integer = 0 To Bitmap1.Width - 1
                 'Se lee el color
                 Color = Bitmap1.GetPixel(PosX, PosY)
-                ValorRGB = New RGB(CByte(Color.R.ToString), CByte(Color.G.ToString), CByte(Color.B.ToString))
+                ValorRGB = New RGB(Color.R, Color.G, Color.B)
                 'Se pasa a HSL
                 ValorHSL = RGBToHSLNew(ValorRGB)
                 'Se pasa los valores de color a un entero
-                Dim NewColor As Integer = CByte(Color.R.ToString) * 0.299 + CByte(Color.G.ToString) * 0.587 + CByte(Color.B.ToString) * 0.114
+                Dim NewColor As Integer = Color.R * 0.299 + Color.G * 0.587 + Color.B * 0.114
                 Dim MinimoColor As Integer
                 Dim MaximoColor As Integer
                 ' The window is ±15° around ToneHColor. Near 0 or 360 it wraps, and MinimoColor
@@ -2861,7 +2861,7 @@ Public Class Graficos
             For PosX As Integer = 0 To Bitmap1.Width - 1
                 'Se lee el color
                 Color = Bitmap1.GetPixel(PosX, PosY)
-                ValorRGB = New RGB(CByte(Color.R.ToString), CByte(Color.G.ToString), CByte(Color.B.ToString))
+                ValorRGB = New RGB(Color.R, Color.G, Color.B)
                 'Se pasa a HSL
                 ValorHSL = RGBToHSLNew(ValorRGB)
                 'Se pasa los valores de color a un entero
@@ -2937,9 +2937,9 @@ Public Class Graficos
                 Color = Bitmap1.GetPixel(PosX, PosY)
                 ' The weights of 1/4, 1/6.333 and 1/2 apply to channel + 1 and sum to about 0.908.
                 ' Black maps to 1 and white to 232, and blue weighs most.
-                Dim ActualGrayColorRed As Integer = CInt(Color.R.ToString) + 1
-                Dim ActualGrayColorGreen As Integer = CInt(Color.G.ToString) + 1
-                Dim ActualGrayColorBlue As Integer = CInt(Color.B.ToString) + 1
+                Dim ActualGrayColorRed As Integer = Color.R + 1
+                Dim ActualGrayColorGreen As Integer = Color.G + 1
+                Dim ActualGrayColorBlue As Integer = Color.B + 1
                 '  Se convierte a Gris
                 Dim ActualGrayColor As Integer = CInt((ActualGrayColorRed / 4) + (ActualGrayColorGreen / 6.333) +
                                                         (ActualGrayColorBlue / 2))
@@ -2993,9 +2993,9 @@ Public Class Graficos
                 Color = Bitmap1.GetPixel(PosX, PosY)
 
                 'Se lee el color
-                Dim ColorRed As Integer = CInt(Color.R.ToString)
-                Dim ColorGreen As Integer = CInt(Color.G.ToString)
-                Dim ColorBlue As Integer = CInt(Color.B.ToString)
+                Dim ColorRed As Integer = Color.R
+                Dim ColorGreen As Integer = Color.G
+                Dim ColorBlue As Integer = Color.B
                 ' The eight tests split pixels by which channels are 128 or more. They exclude
                 ' each other and cover every pixel, so exactly one sets NewGreyColor. The average
                 ' is divided with / and then integer-divided with \. (200, 50, 50) has average 100
@@ -3073,9 +3073,9 @@ Public Class Graficos
             For PosX = 0 To Ancho - 1
                 '  Se lee el color
                 Color = Bitmap1.GetPixel(PosX, PosY)
-                Dim ColorRed As Integer = CInt(Color.R.ToString)
-                Dim ColorGreen As Integer = CInt(Color.G.ToString)
-                Dim ColorBlue As Integer = CInt(Color.B.ToString)
+                Dim ColorRed As Integer = Color.R
+                Dim ColorGreen As Integer = Color.G
+                Dim ColorBlue As Integer = Color.B
 
                 '  Se comprueban las condiciones de dibujo
                 If PosY >= (Alto \ 2) - GroseMarco And PosY < (Alto \ 2) + GroseMarco Then
@@ -3148,9 +3148,9 @@ Public Class Graficos
             For PosX = 0 To Ancho - 1
                 '  Se lee el color
                 Color = Bitmap1.GetPixel(PosX, PosY)
-                Dim ColorRed As Integer = CInt(Color.R.ToString)
-                Dim ColorGreen As Integer = CInt(Color.G.ToString)
-                Dim ColorBlue As Integer = CInt(Color.B.ToString)
+                Dim ColorRed As Integer = Color.R
+                Dim ColorGreen As Integer = Color.G
+                Dim ColorBlue As Integer = Color.B
 
                 '  Se comprueban las condiciones de dibujo
                 If PosX >= (Ancho \ 2) - GroseMarco And PosX < (Ancho \ 2) + GroseMarco Then
@@ -3219,9 +3219,9 @@ Public Class Graficos
             For PosX = 0 To Ancho - 1
                 '  Se lee el color
                 Color = Bitmap1.GetPixel(PosX, PosY)
-                Dim ColorRed As Integer = CInt(Color.R.ToString)
-                Dim ColorGreen As Integer = CInt(Color.G.ToString)
-                Dim ColorBlue As Integer = CInt(Color.B.ToString)
+                Dim ColorRed As Integer = Color.R
+                Dim ColorGreen As Integer = Color.G
+                Dim ColorBlue As Integer = Color.B
 
                 '  Se comprueban las condiciones de dibujo
                 If PosY >= (Alto \ 2) - GroseMarco And PosY < (Alto \ 2) + GroseMarco Then
@@ -3289,9 +3289,9 @@ Public Class Graficos
             For PosX = 0 To Ancho - 1
                 '  Se lee el color
                 Color = Bitmap1.GetPixel(PosX, PosY)
-                Dim ColorRed As Integer = CInt(Color.R.ToString)
-                Dim ColorGreen As Integer = CInt(Color.G.ToString)
-                Dim ColorBlue As Integer = CInt(Color.B.ToString)
+                Dim ColorRed As Integer = Color.R
+                Dim ColorGreen As Integer = Color.G
+                Dim ColorBlue As Integer = Color.B
 
                 '  Se comprueban las condiciones de dibujo
                 If Horizontal And ((PosY >= 0 And PosY < GroseMarco) Or (PosY >= Alto - GroseMarco And PosY < Alto)) Then
@@ -3355,9 +3355,9 @@ Public Class Graficos
                 Color = Bitmap1.GetPixel(PosX, PosY)
 
                 'Se lee el color
-                Dim ColorRed As Integer = CInt(Color.R.ToString)
-                Dim ColorGreen As Integer = CInt(Color.G.ToString)
-                Dim ColorBlue As Integer = CInt(Color.B.ToString)
+                Dim ColorRed As Integer = Color.R
+                Dim ColorGreen As Integer = Color.G
+                Dim ColorBlue As Integer = Color.B
                 'Se Pasa el color a gris
                 NewGreyColor = CInt((0.299 * ColorRed) + (0.587 * ColorGreen) + (0.114 * ColorBlue))
                 'Se comprueba el gris
@@ -3439,7 +3439,7 @@ Public Class Graficos
                 Color = Bitmap1.GetPixel(PosX, PosY)
                 Dim ValorRGB As RGB
                 Dim ValorHSL As HSL
-                ValorRGB = New RGB(CByte(Color.R.ToString), CByte(Color.G.ToString), CByte(Color.B.ToString))
+                ValorRGB = New RGB(Color.R, Color.G, Color.B)
                 ValorHSL = RGBToHSLNew(ValorRGB)
                 'Se comvierte - Tono
                 ValorHSL.S = 0
@@ -3542,9 +3542,9 @@ Public Class Graficos
                 Color = Bitmap1.GetPixel(PosX, PosY)
 
                 'Se lee el color
-                Dim ColorRed As Integer = CInt(Color.R.ToString)
-                Dim ColorGreen As Integer = CInt(Color.G.ToString)
-                Dim ColorBlue As Integer = CInt(Color.B.ToString)
+                Dim ColorRed As Integer = Color.R
+                Dim ColorGreen As Integer = Color.G
+                Dim ColorBlue As Integer = Color.B
                 ' The weights sum to 0.98, so white gives 250. Green is always one above the other
                 ' two, even for neutral pixels, so white becomes (250, 251, 250).
                 Gris = CInt((0.45 * ColorRed) + (0.375 * ColorGreen) + (0.155 * ColorBlue))
@@ -3602,9 +3602,9 @@ Public Class Graficos
                 Color = Bitmap1.GetPixel(PosX, PosY)
 
                 'Se lee el color
-                Dim ColorRed As Integer = CInt(Color.R.ToString)
-                Dim ColorGreen As Integer = CInt(Color.G.ToString)
-                Dim ColorBlue As Integer = CInt(Color.B.ToString)
+                Dim ColorRed As Integer = Color.R
+                Dim ColorGreen As Integer = Color.G
+                Dim ColorBlue As Integer = Color.B
                 Gris = CInt((0.299 * ColorRed) + (0.587 * ColorGreen) + (0.114 * ColorBlue))
                 ' Neutral pixels stay exact grays. Colored pixels get (g, g + 1, g + 2), and a
                 ' gray of 254 or 255 clips green or blue at 255.
