@@ -19,15 +19,15 @@ Public Class CambioSuperFiltro
         Imagen3.Image = ImagenTemporal.Image
         ' Each small preview passes only its own start, limit and colour triple, with the other
         ' two triples set to zero.
-        H.AclararImagenSpecial(Imagen1, Convert.ToInt32(GrisImagen1Inicio.Value), Convert.ToInt32(GrisImagen1Limite.Value), PropiedadColorImagen1.Value, 0, 0, 0, 0, 0, 0, False)
-        H.AclararImagenSpecial(Imagen2, 0, 0, 0, Convert.ToInt32(GrisImagen2Inicio.Value), Convert.ToInt32(GrisImagen2Limite.Value), PropiedadColorImagen2.Value, 0, 0, 0, False)
-        H.AclararImagenSpecial(Imagen3, 0, 0, 0, 0, 0, 0, Convert.ToInt32(GrisImagen3Inicio.Value), Convert.ToInt32(GrisImagen3Limite.Value), PropiedadColorImagen3.Value, False)
+        H.AclararImagenSpecial(Imagen1, GrisImagen1Inicio.Value, GrisImagen1Limite.Value, PropiedadColorImagen1.Value, 0, 0, 0, 0, 0, 0, False)
+        H.AclararImagenSpecial(Imagen2, 0, 0, 0, GrisImagen2Inicio.Value, GrisImagen2Limite.Value, PropiedadColorImagen2.Value, 0, 0, 0, False)
+        H.AclararImagenSpecial(Imagen3, 0, 0, 0, 0, 0, 0, GrisImagen3Inicio.Value, GrisImagen3Limite.Value, PropiedadColorImagen3.Value, False)
         ImagenUsuario.Image = ImagenTemporal.Image
         ' The large preview passes all three triples at once, the same values the caller's image
         ' gets on confirm.
-        H.AclararImagenSpecial(ImagenUsuario, Convert.ToInt32(GrisImagen1Inicio.Value), Convert.ToInt32(GrisImagen1Limite.Value), PropiedadColorImagen1.Value,
-            Convert.ToInt32(GrisImagen2Inicio.Value), Convert.ToInt32(GrisImagen2Limite.Value), PropiedadColorImagen2.Value,
-            Convert.ToInt32(GrisImagen3Inicio.Value), Convert.ToInt32(GrisImagen3Limite.Value), PropiedadColorImagen3.Value, False)
+        H.AclararImagenSpecial(ImagenUsuario, GrisImagen1Inicio.Value, GrisImagen1Limite.Value, PropiedadColorImagen1.Value,
+            GrisImagen2Inicio.Value, GrisImagen2Limite.Value, PropiedadColorImagen2.Value,
+            GrisImagen3Inicio.Value, GrisImagen3Limite.Value, PropiedadColorImagen3.Value, False)
         H.Close()
     End Sub
     ''' <summary>
@@ -47,7 +47,7 @@ Public Class CambioSuperFiltro
             Dim H As New Graficos
             ' The full-size image gets all nine values. Its last argument is True, where every
             ' preview passes False.
-            H.AclararImagenSpecial(Imagen, Convert.ToInt32(GrisImagen1Inicio.Value), Convert.ToInt32(GrisImagen1Limite.Value), PropiedadColorImagen1.Value, Convert.ToInt32(GrisImagen2Inicio.Value), Convert.ToInt32(GrisImagen2Limite.Value), PropiedadColorImagen2.Value, Convert.ToInt32(GrisImagen3Inicio.Value), Convert.ToInt32(GrisImagen3Limite.Value), PropiedadColorImagen3.Value, True)
+            H.AclararImagenSpecial(Imagen, GrisImagen1Inicio.Value, GrisImagen1Limite.Value, PropiedadColorImagen1.Value, GrisImagen2Inicio.Value, GrisImagen2Limite.Value, PropiedadColorImagen2.Value, GrisImagen3Inicio.Value, GrisImagen3Limite.Value, PropiedadColorImagen3.Value, True)
             DameImagenSuperFiltro = (Imagen.Image IsNot Nothing)
             H.Close()
         End If

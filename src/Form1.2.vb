@@ -148,7 +148,7 @@ Partial Public Class Form1
 
         If IO.File.Exists(ArchivoMaestro) Then
             ' The path is wrapped in quotes so paths with spaces reach Paint as one argument.
-            Shell("mspaint.exe " & Chr(34) & "" & ArchivoMaestro & "" & Chr(34) & "", vbNormalFocus)
+            Shell("mspaint.exe " & ControlChars.Quote & ArchivoMaestro & ControlChars.Quote, vbNormalFocus)
         End If
     End Sub
 
@@ -294,7 +294,7 @@ Partial Public Class Form1
 
         ' The pixel is read from a copy, so the displayed image is not changed.
         ImagenTemporal.Image.Dispose()
-        ImagenTemporal.Image = CType(Imagen.Image.Clone, Image)
+        ImagenTemporal.Image = Imagen.Image.Clone
         Dim BMP = New Bitmap(ImagenTemporal.Image)
 
         ColorPixel = BMP.GetPixel(Izquierda, Arriba)

@@ -875,7 +875,7 @@ Public Class Graficos
                 If NewColorYellow > 360 Then
                     ValorHSL.H = NewColorYellow - 360
                 Else
-                    ValorHSL.H = CInt(NewColorYellow)
+                    ValorHSL.H = NewColorYellow
                 End If
                 'Se convierte la el contraste de grises a contrase del color
                 Dim NewContrasteAmarillo As Single = ValorHSL.L
@@ -947,12 +947,12 @@ Public Class Graficos
                 If NewColorAmarillo > 360 Then
                     ValorHSL.H = NewColorAmarillo - 360
                 Else
-                    ValorHSL.H = CInt(NewColorAmarillo)
+                    ValorHSL.H = NewColorAmarillo
                 End If
                 If NewColorAmarillo > 360 Then
-                    ValorHSL.H = CInt(NewColorAmarillo - 360)
+                    ValorHSL.H = NewColorAmarillo - 360
                 Else
-                    ValorHSL.H = CInt(NewColorAmarillo)
+                    ValorHSL.H = NewColorAmarillo
                 End If
                 'Se convierte la el contraste de grises a contrase del color
                 Dim NewContrasteAmarillo As Single = hslGris.L
@@ -1402,7 +1402,7 @@ Public Class Graficos
                 'Se pasa los valores de color a un entero
                 Dim Saturacion As Single = ValorHSL.S
                 'Aplicando desdegradado
-                If Saturacion < 1.0F And Saturacion > CSng(0.25) Then Saturacion = CSng(Saturacion - CSng(0.25))
+                If Saturacion < 1.0F And Saturacion > 0.25F Then Saturacion = Saturacion - 0.25F
                 'Se Comprueba
                 If Saturacion >= 1.0 Then
                     Saturacion = 1.0F
@@ -1416,7 +1416,7 @@ Public Class Graficos
                 'Se pasa a RGB
                 ValorRGB = HSLToRGBNew(ValorHSL)
                 'Se convierte
-                Color = Color.FromArgb(CInt(ValorRGB.R), CInt(ValorRGB.G), CInt(ValorRGB.B))
+                Color = Color.FromArgb(ValorRGB.R, ValorRGB.G, ValorRGB.B)
                 '  Se Traspasan los datos
                 Bitmap2.SetPixel(PosX, PosY, Color)
                 '  Se incrementa la barra de progreso

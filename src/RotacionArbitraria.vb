@@ -33,7 +33,7 @@ Public Class RotacionArbitraria
         Dim O As New Graficos 'Invoca creacion de la clase manejadora de graficos.
 
         ' Works on a copy, so the caller's image is untouched until the user accepts.
-        ImagenOriginal.Image = CType(Imagen.Image.Clone(), Image) 'Hace copia de la imagen original.
+        ImagenOriginal.Image = Imagen.Image.Clone() 'Hace copia de la imagen original.
         ImagenUsuario.Image = O.CambiarTamano(ImagenOriginal.Image, 360, 360) 'Inicializa la imagen con el zoom en uno.
         SeCancelo = True 'Solo un Aceptar en esta vez cuenta, tambien si el formulario se vuelve a mostrar.
         ShowDialog() 'Muestra el formulario de rotacion arbitraria al usario.
