@@ -456,10 +456,9 @@ Partial Public Class Form1
     Private Sub ImagenUsuario_MouseClick(sender As Object, e As MouseEventArgs)
     End Sub
 
-    Private Function DimeColoresBase(DimeColorRGB As Color) As String
+    Private Function DimeColoresBase(ElColor As Color) As String
         On Error Resume Next
 
-        Dim ElColor As Color = DimeColorRGB
         Dim myRgb As RGB = New RGB(ElColor.R, ElColor.G, ElColor.B)
         Dim myHsl As HSL = RGBToHSLNew(myRgb)
 

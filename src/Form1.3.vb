@@ -25,17 +25,15 @@ Partial Public Class Form1
 
     Private Sub MenuCambiarValoresHSL_Click(sender As Object, e As EventArgs) Handles MenuCambiarValoresHSL.Click
         On Error Resume Next
-        Dim Pasa As Boolean
         Dim DialogoHSL As New CambiarHSL
-        Pasa = DialogoHSL.DameValoresHSL(ImagenUsuario, 0, 0, 0)
+        DialogoHSL.DameValoresHSL(ImagenUsuario, 0, 0, 0)
         DialogoHSL.Close()
     End Sub
 
     Private Sub MenuRotacionArbitraria_Click(sender As Object, e As EventArgs) Handles MenuRotacionArbitraria.Click
         On Error Resume Next
-        Dim Pasa As Boolean
         Dim DialogoHSL As New RotacionArbitraria
-        Pasa = DialogoHSL.DameRotacion(ImagenUsuario)
+        DialogoHSL.DameRotacion(ImagenUsuario)
         DialogoHSL.Close()
     End Sub
 
@@ -52,8 +50,7 @@ Partial Public Class Form1
     Private Sub MenuConvertirEscalaDeGrisesEnColor_Click(sender As Object, e As EventArgs) Handles MenuConvertirEscalaDeGrisesEnColor.Click
         On Error Resume Next
         Dim DialogoColor As New CambioSuperFiltro
-        Dim pasa As Boolean
-        pasa = DialogoColor.DameImagenSuperFiltro(ImagenUsuario)
+        DialogoColor.DameImagenSuperFiltro(ImagenUsuario)
         DialogoColor.Close()
     End Sub
 
@@ -100,8 +97,7 @@ Partial Public Class Form1
     Private Sub MenuBalancedeColores_Click(sender As Object, e As EventArgs) Handles MenuBalancedeColores.Click
         On Error Resume Next
         Dim BalancandoColor As New CambiarBalanceColores
-        Dim Pasa As Boolean
-        Pasa = BalancandoColor.DameImagenBalanceada(ImagenUsuario)
+        BalancandoColor.DameImagenBalanceada(ImagenUsuario)
         BalancandoColor.Close()
     End Sub
 
@@ -322,7 +318,6 @@ Partial Public Class Form1
     Private Sub MenuTodoAEscalaDeGrisesMenos1Color_Click(sender As Object, e As EventArgs) Handles MenuTodoAEscalaDeGrisesMenos1Color.Click
         On Error Resume Next
         Dim ConvertirGris As New Graficos
-        Dim ColorParaIgnorar As Color = Color.Black
         Dim NuevoRGB As RGB
         Dim NuevoHSL As HSL
         If DialogoColor.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -343,7 +338,6 @@ Partial Public Class Form1
     Private Sub MenuUnColorAEscalaDeGrises_Click(sender As Object, e As EventArgs) Handles MenuUnColorAEscalaDeGrises.Click
         On Error Resume Next
         Dim ConvertirGris As New Graficos
-        Dim ColorParaIgnorar As Color = Color.Black
         Dim NuevoRGB As RGB
         Dim NuevoHSL As HSL
         If DialogoColor.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -357,7 +351,6 @@ Partial Public Class Form1
     Private Sub MenuAislamientoDeColorPorBlanco_Click(sender As Object, e As EventArgs) Handles MenuAislamientoDeColorPorBlanco.Click
         On Error Resume Next
         Dim ConvertirGris As New Graficos
-        Dim ColorParaIgnorar As Color = Color.Black
         Dim NuevoRGB As RGB
         Dim NuevoHSL As HSL
         If DialogoColor.ShowDialog = Windows.Forms.DialogResult.OK Then
