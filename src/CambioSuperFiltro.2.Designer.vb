@@ -39,7 +39,7 @@ Partial Class CambioSuperFiltro
         PropiedadColorImagen3 = New TrackBar()
         GrisImagen3Limite = New NumericUpDown()
         GrisImagen3Inicio = New NumericUpDown()
-        Canceelar = New Button()
+        Cancelar = New Button()
         Aceptar = New Button()
         ImagenTemporal = New PictureBox()
         CType(Imagen1, ComponentModel.ISupportInitialize).BeginInit()
@@ -225,14 +225,14 @@ Partial Class CambioSuperFiltro
         GrisImagen3Inicio.Size = New Size(85, 27)
         GrisImagen3Inicio.TabIndex = 0
         ' 
-        ' Canceelar
+        ' Cancelar
         ' 
-        Canceelar.Location = New Point(431, 394)
-        Canceelar.Name = "Canceelar"
-        Canceelar.Size = New Size(134, 44)
-        Canceelar.TabIndex = 8
-        Canceelar.Text = "Cancelar"
-        Canceelar.UseVisualStyleBackColor = True
+        Cancelar.Location = New Point(431, 394)
+        Cancelar.Name = "Cancelar"
+        Cancelar.Size = New Size(134, 44)
+        Cancelar.TabIndex = 8
+        Cancelar.Text = "Cancelar"
+        Cancelar.UseVisualStyleBackColor = True
         ' 
         ' Aceptar
         ' 
@@ -259,7 +259,7 @@ Partial Class CambioSuperFiltro
         AutoScaleMode = AutoScaleMode.Font
         ClientSize = New Size(800, 450)
         Controls.Add(Aceptar)
-        Controls.Add(Canceelar)
+        Controls.Add(Cancelar)
         Controls.Add(Grupo3)
         Controls.Add(Grupo2)
         Controls.Add(Grupo1)

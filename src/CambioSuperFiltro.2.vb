@@ -43,7 +43,7 @@ Public Class CambioSuperFiltro
         Return SeRealizo
     End Function
 
-    Private Sub Canceelar_Click(sender As Object, e As EventArgs) Handles Canceelar.Click
+    Private Sub Cancelar_Click(sender As Object, e As EventArgs) Handles Cancelar.Click
         On Error Resume Next
         SeCancelo = True
         Hide()

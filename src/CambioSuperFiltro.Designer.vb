@@ -43,7 +43,7 @@ Partial Class CambioSuperFiltro
         PropiedadColorImagen3 = New TrackBar()
         GrisImagen3Limite = New NumericUpDown()
         GrisImagen3Inicio = New NumericUpDown()
-        Canceelar = New Button()
+        Cancelar = New Button()
         Aceptar = New Button()
         ImagenTemporal = New PictureBox()
         CType(Imagen1, ComponentModel.ISupportInitialize).BeginInit()
@@ -263,15 +263,15 @@ Partial Class CambioSuperFiltro
         GrisImagen3Inicio.TabIndex = 0
         GrisImagen3Inicio.Value = New Decimal(New Integer() {112, 0, 0, 0})
         ' 
-        ' Canceelar
+        ' Cancelar
         ' 
-        Canceelar.DialogResult = DialogResult.Cancel
-        Canceelar.Location = New Point(431, 394)
-        Canceelar.Name = "Canceelar"
-        Canceelar.Size = New Size(134, 44)
-        Canceelar.TabIndex = 8
-        Canceelar.Text = "Cancelar"
-        Canceelar.UseVisualStyleBackColor = True
+        Cancelar.DialogResult = DialogResult.Cancel
+        Cancelar.Location = New Point(431, 394)
+        Cancelar.Name = "Cancelar"
+        Cancelar.Size = New Size(134, 44)
+        Cancelar.TabIndex = 8
+        Cancelar.Text = "Cancelar"
+        Cancelar.UseVisualStyleBackColor = True
         ' 
         ' Aceptar
         ' 
@@ -299,7 +299,7 @@ Partial Class CambioSuperFiltro
         AutoScaleMode = AutoScaleMode.Font
         ClientSize = New Size(824, 450)
         Controls.Add(Aceptar)
-        Controls.Add(Canceelar)
+        Controls.Add(Cancelar)
         Controls.Add(Grupo3)
         Controls.Add(Grupo2)
         Controls.Add(Grupo1)
@@ -356,7 +356,7 @@ Partial Class CambioSuperFiltro
     Friend WithEvents PropiedadColorImagen3 As TrackBar
     Friend WithEvents GrisImagen3Limite As NumericUpDown
     Friend WithEvents GrisImagen3Inicio As NumericUpDown
-    Friend WithEvents Canceelar As Button
+    Friend WithEvents Cancelar As Button
     Friend WithEvents Aceptar As Button
     Friend WithEvents ImagenTemporal As PictureBox
     Friend WithEvents LImagen1 As Label

@@ -8,27 +8,27 @@ Public Class CambioSuperFiltro
     Dim SeCancelo As Boolean = True
     Public Sub Refresca()
         On Error Resume Next
-        Dim H As New Graficos
+        Dim Graf As New Graficos
         ' Each refresh starts from a 360 by 360 copy of the hidden ImagenOriginal, so the previews
         ' never build on an earlier preview's result. Because of On Error Resume Next, a failing
         ' step, such as having no image loaded yet, is skipped and the rest still run.
         ImagenTemporal.Image.Dispose()
-        ImagenTemporal.Image = H.CambiarTamano(ImagenOriginal.Image, 360, 360)
+        ImagenTemporal.Image = Graf.CambiarTamano(ImagenOriginal.Image, 360, 360)
         Imagen1.Image = ImagenTemporal.Image
         Imagen2.Image = ImagenTemporal.Image
         Imagen3.Image = ImagenTemporal.Image
         ' Each small preview passes only its own start, limit and colour triple, with the other
         ' two triples set to zero.
-        H.AclararImagenSpecial(Imagen1, GrisImagen1Inicio.Value, GrisImagen1Limite.Value, PropiedadColorImagen1.Value, 0, 0, 0, 0, 0, 0, False)
-        H.AclararImagenSpecial(Imagen2, 0, 0, 0, GrisImagen2Inicio.Value, GrisImagen2Limite.Value, PropiedadColorImagen2.Value, 0, 0, 0, False)
-        H.AclararImagenSpecial(Imagen3, 0, 0, 0, 0, 0, 0, GrisImagen3Inicio.Value, GrisImagen3Limite.Value, PropiedadColorImagen3.Value, False)
+        Graf.AclararImagenSpecial(Imagen1, GrisImagen1Inicio.Value, GrisImagen1Limite.Value, PropiedadColorImagen1.Value, 0, 0, 0, 0, 0, 0, False)
+        Graf.AclararImagenSpecial(Imagen2, 0, 0, 0, GrisImagen2Inicio.Value, GrisImagen2Limite.Value, PropiedadColorImagen2.Value, 0, 0, 0, False)
+        Graf.AclararImagenSpecial(Imagen3, 0, 0, 0, 0, 0, 0, GrisImagen3Inicio.Value, GrisImagen3Limite.Value, PropiedadColorImagen3.Value, False)
         ImagenUsuario.Image = ImagenTemporal.Image
         ' The large preview passes all three triples at once, the same values the caller's image
         ' gets on confirm.
-        H.AclararImagenSpecial(ImagenUsuario, GrisImagen1Inicio.Value, GrisImagen1Limite.Value, PropiedadColorImagen1.Value,
+        Graf.AclararImagenSpecial(ImagenUsuario, GrisImagen1Inicio.Value, GrisImagen1Limite.Value, PropiedadColorImagen1.Value,
             GrisImagen2Inicio.Value, GrisImagen2Limite.Value, PropiedadColorImagen2.Value,
             GrisImagen3Inicio.Value, GrisImagen3Limite.Value, PropiedadColorImagen3.Value, False)
-        H.Close()
+        Graf.Close()
     End Sub
     ''' <summary>
     ''' The return value is True only when the user confirmed and there was a picture. In that case
@@ -44,16 +44,16 @@ Public Class CambioSuperFiltro
         SeCancelo = True
         ShowDialog()
         If SeCancelo = False Then
-            Dim H As New Graficos
+            Dim Graf As New Graficos
             ' The full-size image gets all nine values. Its last argument is True, where every
             ' preview passes False.
-            H.AclararImagenSpecial(Imagen, GrisImagen1Inicio.Value, GrisImagen1Limite.Value, PropiedadColorImagen1.Value, GrisImagen2Inicio.Value, GrisImagen2Limite.Value, PropiedadColorImagen2.Value, GrisImagen3Inicio.Value, GrisImagen3Limite.Value, PropiedadColorImagen3.Value, True)
+            Graf.AclararImagenSpecial(Imagen, GrisImagen1Inicio.Value, GrisImagen1Limite.Value, PropiedadColorImagen1.Value, GrisImagen2Inicio.Value, GrisImagen2Limite.Value, PropiedadColorImagen2.Value, GrisImagen3Inicio.Value, GrisImagen3Limite.Value, PropiedadColorImagen3.Value, True)
             DameImagenSuperFiltro = (Imagen.Image IsNot Nothing)
-            H.Close()
+            Graf.Close()
         End If
     End Function
 
-    Private Sub Canceelar_Click(sender As Object, e As EventArgs) Handles Canceelar.Click
+    Private Sub Cancelar_Click(sender As Object, e As EventArgs) Handles Cancelar.Click
         On Error Resume Next
         SeCancelo = True
         Hide()

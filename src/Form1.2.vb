@@ -366,18 +366,18 @@ Partial Public Class Form1
     Private Sub MenuGuardarComo_Click(sender As Object, e As EventArgs) Handles MenuGuardarComo.Click
         On Error Resume Next
 
-        Dim DialogoAbrirArchivo = New SaveFileDialog With {
+        Dim DialogoGuardarArchivo = New SaveFileDialog With {
             .Filter = "Archivo de Imagen |*.jpg|Archivo de Imagen |*.jpeg|Archivo de Imagen |*.bmp|Archivo de Imagen |*.png|Archivo de Imagen |*.gif"
         }
 
-        If DialogoAbrirArchivo.ShowDialog() = DialogResult.OK Then
+        If DialogoGuardarArchivo.ShowDialog() = DialogResult.OK Then
             ' Err is cleared first so the check below reflects only the Save call.
             Err.Clear()
-            ImagenUsuario.Image.Save(DialogoAbrirArchivo.FileName, FormatoDeImagen(DialogoAbrirArchivo.FileName))
+            ImagenUsuario.Image.Save(DialogoGuardarArchivo.FileName, FormatoDeImagen(DialogoGuardarArchivo.FileName))
             If Err.Number = 0 Then
                 ' Reloading from the new path makes ArchivoMaestro, the title and the size refer
                 ' to the saved file.
-                CargaelArchivo(DialogoAbrirArchivo.FileName)
+                CargaelArchivo(DialogoGuardarArchivo.FileName)
             Else
                 MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
             End If

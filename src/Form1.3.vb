@@ -32,9 +32,9 @@ Partial Public Class Form1
 
     Private Sub MenuRotacionArbitraria_Click(sender As Object, e As EventArgs) Handles MenuRotacionArbitraria.Click
         On Error Resume Next
-        Dim DialogoHSL As New RotacionArbitraria
-        DialogoHSL.DameRotacion(ImagenUsuario)
-        DialogoHSL.Close()
+        Dim DialogoRotacion As New RotacionArbitraria
+        DialogoRotacion.DameRotacion(ImagenUsuario)
+        DialogoRotacion.Close()
     End Sub
 
     Private Sub MenuRotar180_Click(sender As Object, e As EventArgs) Handles MenuRotar180.Click
@@ -49,9 +49,9 @@ Partial Public Class Form1
 
     Private Sub MenuConvertirEscalaDeGrisesEnColor_Click(sender As Object, e As EventArgs) Handles MenuConvertirEscalaDeGrisesEnColor.Click
         On Error Resume Next
-        Dim DialogoColor As New CambioSuperFiltro
-        DialogoColor.DameImagenSuperFiltro(ImagenUsuario)
-        DialogoColor.Close()
+        Dim DialogoSuperFiltro As New CambioSuperFiltro
+        DialogoSuperFiltro.DameImagenSuperFiltro(ImagenUsuario)
+        DialogoSuperFiltro.Close()
     End Sub
 
     ''' <summary>
@@ -72,9 +72,9 @@ Partial Public Class Form1
                 MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
                 Exit Sub
             End If
-            Dim CambioExotismo As New Graficos
-            CambioExotismo.MezclarImagenes(ImagenUsuario, SubImagenUsuario, True)
-            CambioExotismo.Close()
+            Dim Fusion As New Graficos
+            Fusion.MezclarImagenes(ImagenUsuario, SubImagenUsuario, True)
+            Fusion.Close()
         End If
     End Sub
 
@@ -190,7 +190,7 @@ Partial Public Class Form1
         ConvertirGrises.Close()
     End Sub
 
-    Private Sub MenuHacerZoom_Click_1(sender As Object, e As EventArgs) Handles MenuHacerZoom.Click
+    Private Sub MenuHacerZoom_Click(sender As Object, e As EventArgs) Handles MenuHacerZoom.Click
         On Error Resume Next
         Dim Pasa As Boolean
         Dim NuevoAncho As Integer = 0
@@ -246,9 +246,9 @@ Partial Public Class Form1
                 MsgBox(Err.Description, MsgBoxStyle.Critical, Err.Number)
                 Exit Sub
             End If
-            Dim CambioExotismo As New Graficos
-            CambioExotismo.MezclarImagenes(ImagenUsuario, SubImagenUsuario, True)
-            CambioExotismo.Close()
+            Dim Fusion As New Graficos
+            Fusion.MezclarImagenes(ImagenUsuario, SubImagenUsuario, True)
+            Fusion.Close()
         End If
     End Sub
 
@@ -363,9 +363,9 @@ Partial Public Class Form1
 
     Private Sub MenuRealzarColores_Click(sender As Object, e As EventArgs) Handles MenuRealzarColores.Click
         On Error Resume Next
-        Dim CambiarGris As New Graficos
-        CambiarGris.RealzarColores(ImagenUsuario)
-        CambiarGris.Close()
+        Dim ConvertirAEfecto As New Graficos
+        ConvertirAEfecto.RealzarColores(ImagenUsuario)
+        ConvertirAEfecto.Close()
     End Sub
 
     Private Sub MenuAbrirconPaint_Click(sender As Object, e As EventArgs) Handles MenuAbrirconPaint.Click
@@ -380,30 +380,30 @@ Partial Public Class Form1
 
     Private Sub MenuDegradadoDelColor_Click(sender As Object, e As EventArgs) Handles MenuDegradadoDelColor.Click
         On Error Resume Next
-        Dim Rotar As New Graficos
-        Rotar.ConvertirDegradadoDelColor(ImagenUsuario, True)
-        Rotar.Close()
+        Dim ConvertirAEfecto As New Graficos
+        ConvertirAEfecto.ConvertirDegradadoDelColor(ImagenUsuario, True)
+        ConvertirAEfecto.Close()
     End Sub
 
     Private Sub MenuDistorsiónDeImagen_Click(sender As Object, e As EventArgs) Handles MenuDistorsiónDeImagen.Click
         On Error Resume Next
-        Dim Rotar As New Graficos
-        Rotar.ConvertirImagenNocturna(ImagenUsuario, True)
-        Rotar.Close()
+        Dim ConvertirAEfecto As New Graficos
+        ConvertirAEfecto.ConvertirImagenNocturna(ImagenUsuario, True)
+        ConvertirAEfecto.Close()
     End Sub
 
     Private Sub MenuImagenPasion_Click(sender As Object, e As EventArgs) Handles MenuImagenPasion.Click
         On Error Resume Next
-        Dim Rotar As New Graficos
-        Rotar.ConvertirImagenPasion(ImagenUsuario, True)
-        Rotar.Close()
+        Dim ConvertirAEfecto As New Graficos
+        ConvertirAEfecto.ConvertirImagenPasion(ImagenUsuario, True)
+        ConvertirAEfecto.Close()
     End Sub
 
     Private Sub MenuImagenSelvatica_Click(sender As Object, e As EventArgs) Handles MenuImagenSelvatica.Click
         On Error Resume Next
-        Dim Rotar As New Graficos
-        Rotar.ConvertirImagenSelvatica(ImagenUsuario, True)
-        Rotar.Close()
+        Dim ConvertirAEfecto As New Graficos
+        ConvertirAEfecto.ConvertirImagenSelvatica(ImagenUsuario, True)
+        ConvertirAEfecto.Close()
     End Sub
 
     Private Sub MenuHerramientas_Click(sender As Object, e As EventArgs)
@@ -412,9 +412,9 @@ Partial Public Class Form1
 
     Private Sub MenuColorizacionEspecial_Click(sender As Object, e As EventArgs) Handles MenuColorizacionEspecial.Click
         On Error Resume Next
-        Dim CambiarGris As New Graficos
-        CambiarGris.ColorizacionEspecial(ImagenUsuario)
-        CambiarGris.Close()
+        Dim ConvertirAEfecto As New Graficos
+        ConvertirAEfecto.ColorizacionEspecial(ImagenUsuario)
+        ConvertirAEfecto.Close()
     End Sub
 
     Private Sub MenuGrisesDesdeTonoHSL_Click(sender As Object, e As EventArgs) Handles MenuGrisesDesdeTonoHSL.Click
@@ -441,10 +441,10 @@ Partial Public Class Form1
     Private Sub AcercaDeToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AcercaDeToolStripMenuItem.Click
         On Error Resume Next
         ' A new about form is built on every click. ShowDialog blocks until the user dismisses it.
-        Dim Информация As New Acercade
-        Информация.ShowDialog()
-        Информация.Close()
-        Информация.Dispose()
+        Dim DialogoAcercade As New Acercade
+        DialogoAcercade.ShowDialog()
+        DialogoAcercade.Close()
+        DialogoAcercade.Dispose()
     End Sub
 
     Private Sub MenuCrearMarco_Click(sender As Object, e As EventArgs) Handles MenuCrearMarco.Click
@@ -517,12 +517,12 @@ Partial Public Class Form1
 
     Private Sub MenuAbrirTodoNegro_Click(sender As Object, e As EventArgs) Handles MenuAbrirTodoNegro.Click
         On Error Resume Next
-        Dim TodoBlanco As New Graficos
+        Dim TodoNegro As New Graficos
         ' As in the all-white handler, the copy keeps ConvertirTodoNegro from blackening the
         ' template held in BlancoPredeterminado.
         ImagenUsuario.Image = BlancoPredeterminado.Image.Clone
-        TodoBlanco.ConvertirTodoNegro(ImagenUsuario)
-        TodoBlanco.Close()
+        TodoNegro.ConvertirTodoNegro(ImagenUsuario)
+        TodoNegro.Close()
     End Sub
 
     Private Sub MenuGrisRealCompresion_Click(sender As Object, e As EventArgs) Handles MenuGrisRealCompresion.Click

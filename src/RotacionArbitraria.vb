@@ -1,5 +1,3 @@
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement.Tab
-
 Public Class RotacionArbitraria
     ''' <summary>
     ''' Starts True so that closing the window without pressing Aceptar is treated as a cancel.
@@ -11,14 +9,14 @@ Public Class RotacionArbitraria
     ''' </summary>
     Sub RefrescaImagen()
         On Error Resume Next 'Si se genera un error, continuar con la siguiente instruccion.
-        Dim O As New Graficos 'Invoca creacion de la clase manejadora de graficos.
+        Dim Graf As New Graficos 'Invoca creacion de la clase manejadora de graficos.
 
         ' The preview is always rebuilt from ImagenOriginal, so each slider move rotates the
         ' original by the full angle instead of adding to the previous rotation.
         ImagenUsuario.Image.Dispose() 'Libera la vista previa anterior antes de reemplazarla.
-        ImagenUsuario.Image = O.CambiarTamano(ImagenOriginal.Image, 360, 360) 'Para poder rotar la imagen se debe igualar la altura y anchura de la imagen a rotar.
-        O.RotarArbitraria(ImagenUsuario, PropiedadAngulo.Value) 'Hace rotar la matriz y pasa su imagen a la imagen original en pantalla (VQ).
-        O.Close() 'Destruye la instancia de la clase creada para manejar los graficos.
+        ImagenUsuario.Image = Graf.CambiarTamano(ImagenOriginal.Image, 360, 360) 'Para poder rotar la imagen se debe igualar la altura y anchura de la imagen a rotar.
+        Graf.RotarArbitraria(ImagenUsuario, PropiedadAngulo.Value) 'Hace rotar la matriz y pasa su imagen a la imagen original en pantalla (VQ).
+        Graf.Close() 'Destruye la instancia de la clase creada para manejar los graficos.
     End Sub
 
     ''' <summary>
@@ -30,37 +28,37 @@ Public Class RotacionArbitraria
         Dim ok As Boolean = False
 
         On Error Resume Next 'Si se genera un error, continuar con la siguiente instruccion.
-        Dim O As New Graficos 'Invoca creacion de la clase manejadora de graficos.
+        Dim Graf As New Graficos 'Invoca creacion de la clase manejadora de graficos.
 
         ' Works on a copy, so the caller's image is untouched until the user accepts.
         ImagenOriginal.Image = Imagen.Image.Clone() 'Hace copia de la imagen original.
-        ImagenUsuario.Image = O.CambiarTamano(ImagenOriginal.Image, 360, 360) 'Inicializa la imagen con el zoom en uno.
+        ImagenUsuario.Image = Graf.CambiarTamano(ImagenOriginal.Image, 360, 360) 'Inicializa la imagen con el zoom en uno.
         SeCancelo = True 'Solo un Aceptar en esta vez cuenta, tambien si el formulario se vuelve a mostrar.
         ShowDialog() 'Muestra el formulario de rotacion arbitraria al usario.
 
         ' SeCancelo is False only when Aceptar_Click ran during this dialog.
         If (Not SeCancelo) Then '¿El usuario acepto los cambios arbitrarios?
-            Dim Altura As Integer = 0 'Declara una variable que almacena el lado de mayor tamano entre altura y anchura.
+            Dim LadoMayor As Integer = 0 'Declara una variable que almacena el lado de mayor tamano entre altura y anchura.
 
-            ' Takes the longer side so the square loses no resolution, e.g. 800x600 gives Altura
+            ' Takes the longer side so the square loses no resolution, e.g. 800x600 gives LadoMayor
             ' 800 and an 800x800 square.
             If ImagenOriginal.Image.Width > ImagenOriginal.Image.Height Then 'La mas larga es el ancho?
-                Altura = ImagenOriginal.Image.Width 'Como la mas larga es el ancho se hace que la alrura cambie al valor de la anchura.
+                LadoMayor = ImagenOriginal.Image.Width 'Como la mas larga es el ancho se hace que la alrura cambie al valor de la anchura.
             Else 'No, la mas larga es la altura
-                Altura = ImagenOriginal.Image.Height 'Como la mas larga es la altura se hace que el ancho cambie al valor de la altura.
+                LadoMayor = ImagenOriginal.Image.Height 'Como la mas larga es la altura se hace que el ancho cambie al valor de la altura.
             End If
 
-            ImagenUsuario.Image = O.CambiarTamano(ImagenOriginal.Image, Altura, Altura) 'Iguala la altura y anchura al lado mayor para poder rotar la imagen.
+            ImagenUsuario.Image = Graf.CambiarTamano(ImagenOriginal.Image, LadoMayor, LadoMayor) 'Iguala la altura y anchura al lado mayor para poder rotar la imagen.
 
             ' The angle is the slider value, 0 to 360, the same value the preview used.
-            O.RotarArbitraria(ImagenUsuario, PropiedadAngulo.Value) 'Hace rotar la matriz y pasa su imagen a la imagen original en pantalla (VQ).
+            Graf.RotarArbitraria(ImagenUsuario, PropiedadAngulo.Value) 'Hace rotar la matriz y pasa su imagen a la imagen original en pantalla (VQ).
             ' Stretches the rotated square back to the original size, e.g. 800x800 back to
             ' 800x600.
-            Imagen.Image = O.CambiarTamano(ImagenUsuario.Image, ImagenOriginal.Image.Width, ImagenOriginal.Image.Height)
+            Imagen.Image = Graf.CambiarTamano(ImagenUsuario.Image, ImagenOriginal.Image.Width, ImagenOriginal.Image.Height)
             ok = (Err.Number = 0) 'Indica si el proceso se realizo exitosamente; sin imagen falla y queda False.
         End If
 
-        O.Close() 'Destruye la instancia de la clase creada para manejar los graficos.
+        Graf.Close() 'Destruye la instancia de la clase creada para manejar los graficos.
         ' True only when the user accepted and the caller's image was replaced.
         Return ok 'Regresa el valor del proceso, exitoso o fallido.
     End Function

@@ -60,7 +60,7 @@ Public Class DialogosTests
             Assert.Equal("100", Etiqueta)
             Assert.Equal("200,148,164 200,100,100", Previa)
             Assert.Equal("200,148,164", Pixeles(Principal.ImagenUsuario, New Point(0, 0)))
-            Responder(Sub() Principal.MenuConvertirEscalaDeGrisesEnColor.PerformClick(), Sub(Caja) CType(Caja, CambioSuperFiltro).Canceelar.PerformClick())
+            Responder(Sub() Principal.MenuConvertirEscalaDeGrisesEnColor.PerformClick(), Sub(Caja) CType(Caja, CambioSuperFiltro).Cancelar.PerformClick())
             Assert.Equal("200,148,164", Pixeles(Principal.ImagenUsuario, New Point(0, 0)))
             ' The dialog's end gives the main window back.
             Assert.True(Principal.Enabled)
