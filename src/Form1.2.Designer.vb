@@ -5,7 +5,7 @@ Partial Class Form1
     Friend WithEvents MenuRealzarColores As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem17 As ToolStripSeparator
     Friend WithEvents PropiedadFileSizeLen As Label
-    Friend WithEvents Label2 As Label
+    Friend WithEvents LabelFileSizeLen As Label
     Friend WithEvents MenuBalancedeColores As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem19 As ToolStripSeparator
     Friend WithEvents MenuRotar90GradosDerecha As ToolStripMenuItem
@@ -27,7 +27,7 @@ Partial Class Form1
     Friend WithEvents MenuConvertirEscalaGrisesGeneral As ToolStripMenuItem
     Friend WithEvents MenuConvertirGrisesEstandar As ToolStripMenuItem
     Friend WithEvents MenuIluminaciónRGB33 As ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem23 As ToolStripMenuItem
+    Friend WithEvents MenuEfectos As ToolStripMenuItem
     Friend WithEvents MenuEfectoFotoCopia As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem25 As ToolStripSeparator
     Friend WithEvents MenuEfectoFotoSepia As ToolStripMenuItem

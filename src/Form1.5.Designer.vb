@@ -47,7 +47,7 @@ Partial Class Form1
         ToolStripMenuItem24 = New ToolStripSeparator()
         MenuEspecialBGRMetodoPol = New ToolStripMenuItem()
         ToolStripMenuItem10 = New ToolStripSeparator()
-        ToolStripMenuItem23 = New ToolStripMenuItem()
+        MenuEfectos = New ToolStripMenuItem()
         MenuEfectoNegativo = New ToolStripMenuItem()
         ToolStripMenuItem26 = New ToolStripSeparator()
         MenuMonoCromo = New ToolStripMenuItem()
@@ -129,7 +129,7 @@ Partial Class Form1
         PropiedadPosicion = New Label()
         LabelPosición = New Label()
         PropiedadFileSizeLen = New Label()
-        Label2 = New Label()
+        LabelFileSizeLen = New Label()
         PropiedadHSL = New Label()
         LabelHSL = New Label()
         PropiedadDeColor = New Label()
@@ -314,7 +314,7 @@ Partial Class Form1
         ' 
         ' MenuHerramientas
         ' 
-        MenuHerramientas.DropDownItems.AddRange(New ToolStripItem() {MenuConvertirEscalaGrisesGeneral, ToolStripMenuItem10, ToolStripMenuItem23, ToolStripMenuItem21, MenuSubstituirGrises, ToolStripMenuItem17, MenuRealzarColores, ToolStripMenuItem27, MenuColorizacionEspecial, ColorizarGrisesEspecial, MenuColorizacion, MenuConvertirEscalaDeGrisesEnColor, ToolStripMenuItem6, MenuCambiarValoresHSL, MenuBalancedeColores, ToolStripMenuItem15, MenuFusionDe2Imagenes, ToolStripMenuItem16, MenuAclararImagen, MenuOscurecerImagen})
+        MenuHerramientas.DropDownItems.AddRange(New ToolStripItem() {MenuConvertirEscalaGrisesGeneral, ToolStripMenuItem10, MenuEfectos, ToolStripMenuItem21, MenuSubstituirGrises, ToolStripMenuItem17, MenuRealzarColores, ToolStripMenuItem27, MenuColorizacionEspecial, ColorizarGrisesEspecial, MenuColorizacion, MenuConvertirEscalaDeGrisesEnColor, ToolStripMenuItem6, MenuCambiarValoresHSL, MenuBalancedeColores, ToolStripMenuItem15, MenuFusionDe2Imagenes, ToolStripMenuItem16, MenuAclararImagen, MenuOscurecerImagen})
         MenuHerramientas.Name = "MenuHerramientas"
         MenuHerramientas.Size = New Size(112, 24)
         MenuHerramientas.Text = "Herramientas"
@@ -411,12 +411,12 @@ Partial Class Form1
         ToolStripMenuItem10.Name = "ToolStripMenuItem10"
         ToolStripMenuItem10.Size = New Size(463, 6)
         ' 
-        ' ToolStripMenuItem23
+        ' MenuEfectos
         ' 
-        ToolStripMenuItem23.DropDownItems.AddRange(New ToolStripItem() {MenuEfectoNegativo, ToolStripMenuItem26, MenuMonoCromo, ToolStripMenuItem33, MenuFotoCopiaBlancosyNegros, ToolStripSeparator1, MenuEfectoFotoCopia, ToolStripMenuItem31, MenuEfectoFotoSepia, ToolStripMenuItem2, MenuDistorsiónDeImagen, ToolStripMenuItem12, MenuImagenPasion, ToolStripMenuItem18, MenuImagenSelvatica, ToolStripMenuItem3, MenuDegradadoDelColor, ToolStripMenuItem25})
-        ToolStripMenuItem23.Name = "ToolStripMenuItem23"
-        ToolStripMenuItem23.Size = New Size(466, 26)
-        ToolStripMenuItem23.Text = "Efectos"
+        MenuEfectos.DropDownItems.AddRange(New ToolStripItem() {MenuEfectoNegativo, ToolStripMenuItem26, MenuMonoCromo, ToolStripMenuItem33, MenuFotoCopiaBlancosyNegros, ToolStripSeparator1, MenuEfectoFotoCopia, ToolStripMenuItem31, MenuEfectoFotoSepia, ToolStripMenuItem2, MenuDistorsiónDeImagen, ToolStripMenuItem12, MenuImagenPasion, ToolStripMenuItem18, MenuImagenSelvatica, ToolStripMenuItem3, MenuDegradadoDelColor, ToolStripMenuItem25})
+        MenuEfectos.Name = "MenuEfectos"
+        MenuEfectos.Size = New Size(466, 26)
+        MenuEfectos.Text = "Efectos"
         ' 
         ' MenuEfectoNegativo
         ' 
@@ -874,7 +874,7 @@ Partial Class Form1
         PropiedadesImagen.Controls.Add(PropiedadPosicion)
         PropiedadesImagen.Controls.Add(LabelPosición)
         PropiedadesImagen.Controls.Add(PropiedadFileSizeLen)
-        PropiedadesImagen.Controls.Add(Label2)
+        PropiedadesImagen.Controls.Add(LabelFileSizeLen)
         PropiedadesImagen.Controls.Add(PropiedadHSL)
         PropiedadesImagen.Controls.Add(LabelHSL)
         PropiedadesImagen.Controls.Add(PropiedadDeColor)
@@ -919,15 +919,15 @@ Partial Class Form1
         PropiedadFileSizeLen.Text = "0 Bytes"
         PropiedadFileSizeLen.TextAlign = ContentAlignment.MiddleCenter
         ' 
-        ' Label2
+        ' LabelFileSizeLen
         ' 
-        Label2.AutoSize = True
-        Label2.ForeColor = Color.Blue
-        Label2.Location = New Point(6, 334)
-        Label2.Name = "Label2"
-        Label2.Size = New Size(122, 20)
-        Label2.TabIndex = 8
-        Label2.Text = "Tamaño en Disco"
+        LabelFileSizeLen.AutoSize = True
+        LabelFileSizeLen.ForeColor = Color.Blue
+        LabelFileSizeLen.Location = New Point(6, 334)
+        LabelFileSizeLen.Name = "LabelFileSizeLen"
+        LabelFileSizeLen.Size = New Size(122, 20)
+        LabelFileSizeLen.TabIndex = 8
+        LabelFileSizeLen.Text = "Tamaño en Disco"
         ' 
         ' PropiedadHSL
         ' 

@@ -50,7 +50,7 @@ Partial Class Form1
         Me.ToolStripMenuItem24 = New System.Windows.Forms.ToolStripSeparator()
         Me.MenuEspecialBGRMetodoPelleno = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem23 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuEfectos = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuInversos = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuNegativoNormal = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem41 = New System.Windows.Forms.ToolStripSeparator()
@@ -145,7 +145,7 @@ Partial Class Form1
         Me.PropiedadPosicion = New System.Windows.Forms.Label()
         Me.LabelPosición = New System.Windows.Forms.Label()
         Me.PropiedadFileSizeLen = New System.Windows.Forms.Label()
-        Me.Label2 = New System.Windows.Forms.Label()
+        Me.LabelFileSizeLen = New System.Windows.Forms.Label()
         Me.PropiedadHSL = New System.Windows.Forms.Label()
         Me.LabelHSL = New System.Windows.Forms.Label()
         Me.PropiedadDeColor = New System.Windows.Forms.Label()
@@ -331,7 +331,7 @@ Partial Class Form1
         '
         'MenuHerramientas
         '
-        Me.MenuHerramientas.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuConvertirEscalaGrisesGeneral, Me.ToolStripMenuItem10, Me.ToolStripMenuItem23, Me.ToolStripMenuItem43, Me.MenuUnirElPar, Me.ToolStripMenuItem21, Me.MenuSubstituirGrises, Me.ToolStripMenuItem17, Me.MenuRealzarColores, Me.ToolStripMenuItem27, Me.MenuColorizacionEspecial, Me.MenuColorizacion, Me.MenuConvertirEscalaDeGrisesEnColor, Me.ToolStripMenuItem6, Me.MenuCambiarValoresHSL, Me.MenuBalancedeColores, Me.ToolStripMenuItem15, Me.MenuFusionDe2Imagenes, Me.ToolStripMenuItem16, Me.MenuAclararImagen, Me.MenuOscurecerImagen})
+        Me.MenuHerramientas.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuConvertirEscalaGrisesGeneral, Me.ToolStripMenuItem10, Me.MenuEfectos, Me.ToolStripMenuItem43, Me.MenuUnirElPar, Me.ToolStripMenuItem21, Me.MenuSubstituirGrises, Me.ToolStripMenuItem17, Me.MenuRealzarColores, Me.ToolStripMenuItem27, Me.MenuColorizacionEspecial, Me.MenuColorizacion, Me.MenuConvertirEscalaDeGrisesEnColor, Me.ToolStripMenuItem6, Me.MenuCambiarValoresHSL, Me.MenuBalancedeColores, Me.ToolStripMenuItem15, Me.MenuFusionDe2Imagenes, Me.ToolStripMenuItem16, Me.MenuAclararImagen, Me.MenuOscurecerImagen})
         Me.MenuHerramientas.Name = "MenuHerramientas"
         Me.MenuHerramientas.Size = New System.Drawing.Size(112, 24)
         Me.MenuHerramientas.Text = "Herramientas"
@@ -428,12 +428,12 @@ Partial Class Form1
         Me.ToolStripMenuItem10.Name = "ToolStripMenuItem10"
         Me.ToolStripMenuItem10.Size = New System.Drawing.Size(359, 6)
         '
-        'ToolStripMenuItem23
+        'MenuEfectos
         '
-        Me.ToolStripMenuItem23.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuInversos, Me.ToolStripMenuItem40, Me.MenuMonoCromo, Me.ToolStripMenuItem33, Me.MenuFotoCopiaBlancosyNegros, Me.ToolStripSeparator1, Me.MenuEfectoFotoCopia, Me.ToolStripMenuItem31, Me.MenuEfectoFotoSepia, Me.ToolStripMenuItem2, Me.MenuDistorsiónDeImagen, Me.ToolStripMenuItem12, Me.MenuImagenPasion, Me.ToolStripMenuItem18, Me.MenuImagenSelvatica, Me.ToolStripMenuItem3, Me.MenuDegradadoDelColor, Me.ToolStripMenuItem25})
-        Me.ToolStripMenuItem23.Name = "ToolStripMenuItem23"
-        Me.ToolStripMenuItem23.Size = New System.Drawing.Size(362, 26)
-        Me.ToolStripMenuItem23.Text = "Efectos"
+        Me.MenuEfectos.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuInversos, Me.ToolStripMenuItem40, Me.MenuMonoCromo, Me.ToolStripMenuItem33, Me.MenuFotoCopiaBlancosyNegros, Me.ToolStripSeparator1, Me.MenuEfectoFotoCopia, Me.ToolStripMenuItem31, Me.MenuEfectoFotoSepia, Me.ToolStripMenuItem2, Me.MenuDistorsiónDeImagen, Me.ToolStripMenuItem12, Me.MenuImagenPasion, Me.ToolStripMenuItem18, Me.MenuImagenSelvatica, Me.ToolStripMenuItem3, Me.MenuDegradadoDelColor, Me.ToolStripMenuItem25})
+        Me.MenuEfectos.Name = "MenuEfectos"
+        Me.MenuEfectos.Size = New System.Drawing.Size(362, 26)
+        Me.MenuEfectos.Text = "Efectos"
         '
         'MenuInversos
         '
@@ -973,7 +973,7 @@ Partial Class Form1
         Me.PropiedadesImagen.Controls.Add(Me.PropiedadPosicion)
         Me.PropiedadesImagen.Controls.Add(Me.LabelPosición)
         Me.PropiedadesImagen.Controls.Add(Me.PropiedadFileSizeLen)
-        Me.PropiedadesImagen.Controls.Add(Me.Label2)
+        Me.PropiedadesImagen.Controls.Add(Me.LabelFileSizeLen)
         Me.PropiedadesImagen.Controls.Add(Me.PropiedadHSL)
         Me.PropiedadesImagen.Controls.Add(Me.LabelHSL)
         Me.PropiedadesImagen.Controls.Add(Me.PropiedadDeColor)
@@ -1018,15 +1018,15 @@ Partial Class Form1
         Me.PropiedadFileSizeLen.Text = "0 Bytes"
         Me.PropiedadFileSizeLen.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label2
+        'LabelFileSizeLen
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.ForeColor = System.Drawing.Color.Blue
-        Me.Label2.Location = New System.Drawing.Point(6, 334)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(122, 20)
-        Me.Label2.TabIndex = 8
-        Me.Label2.Text = "Tamaño en Disco"
+        Me.LabelFileSizeLen.AutoSize = True
+        Me.LabelFileSizeLen.ForeColor = System.Drawing.Color.Blue
+        Me.LabelFileSizeLen.Location = New System.Drawing.Point(6, 334)
+        Me.LabelFileSizeLen.Name = "LabelFileSizeLen"
+        Me.LabelFileSizeLen.Size = New System.Drawing.Size(122, 20)
+        Me.LabelFileSizeLen.TabIndex = 8
+        Me.LabelFileSizeLen.Text = "Tamaño en Disco"
         '
         'PropiedadHSL
         '
