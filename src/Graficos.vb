@@ -268,7 +268,6 @@ Public Class Graficos
     Public Sub CreateImageOfDir(ByRef Imagen As PictureBox, Optional ByVal FolderPath As String = Nothing)
         On Error Resume Next
         Dim Dimension_X As Integer
-        Dim Dimension_Y As Integer
         Dim ListOfImage As String()
         Dim X_Count, Y_Count As Integer
         Dim I As Integer
@@ -338,7 +337,6 @@ Public Class Graficos
             Dim Ancho As Integer
             Dim Alto As Integer
             Dim IncrementoX As Integer
-            Dim IncrementoY As Integer
             Dim Grados As Single
 
             Ancho = 680
@@ -380,7 +378,6 @@ Public Class Graficos
         Dim NewAnchoFromWith As Integer
         Dim NewAltoFromWith As Integer
         Dim SetColor As Color = Color.Black
-        Dim GetImage As Image
 
         Width = Bitmap.Width
         Height = Bitmap.Height
@@ -612,8 +609,6 @@ Public Class Graficos
         Dim Bitmap2 As Bitmap
         Dim BitmapResult As Bitmap
         Dim Lec1 As Color = Color.Black
-        Dim Lec2 As Color = Color.Black
-        Dim LecResult As Color = Color.Black
 
         Imagen1.Image = Image1.Image.Clone
         Imagen2.Image = Image2.Image.Clone
@@ -958,7 +953,6 @@ Public Class Graficos
                 Dim NewContrasteAmarillo As Single = hslGris.L
                 ' The gray triple has S 0, so NewNumeroAzul equals the gray's lightness and the
                 ' clamp never acts. Darker grays give less saturated colors.
-                Dim NewBrilleAmarillo As Single = hslGris.S
                 Dim NewNumeroAzul As Single = hslGris.L - hslGris.S
                 If NewNumeroAzul < 0 Then NewNumeroAzul = 0
                 If NewNumeroAzul > 1 Then NewNumeroAzul = 1
@@ -1090,7 +1084,6 @@ Public Class Graficos
                 Dim ColorRed As Integer = Color.R
                 Dim ColorGreen As Integer = Color.G
                 Dim ColorBlue As Integer = Color.B
-                Dim Gris As Integer = (ColorRed + ColorGreen + ColorBlue) / 3
                 ' Each channel becomes (c + 1) × k − 1, with k = 2 for red, 4/3 for green and 4
                 ' for blue. Red reaches 255 at 127, green at 191 and blue at 63. Higher inputs
                 ' clip in the clamp below. Red 63 gives 127.
