@@ -272,20 +272,20 @@ Public Class Graficos
         Dim X_Count, Y_Count As Integer
         Dim I As Integer
         Dim CountImageDir As Integer
-        Dim Fichero As Object
+        Dim Carpeta As Object
         Dim ObjFSO As Object
         Dim Archivo As Object
 
         ' VB's string = treats Nothing and "" as equal, so an empty path also returns here.
         If FolderPath = Nothing Then Exit Sub
         ObjFSO = CreateObject("Scripting.FileSystemObject")
-        Fichero = ObjFSO.GetFolder(FolderPath)
+        Carpeta = ObjFSO.GetFolder(FolderPath)
 
         ' A missing folder makes GetFolder fail. Under Resume Next, only Err.Number shows this.
         If Err.Number Then Exit Sub
 
         ''No hay Archivos
-        If Fichero.Files.Count = 0 Then
+        If Carpeta.Files.Count = 0 Then
             Exit Sub
         End If
 
@@ -299,7 +299,7 @@ Public Class Graficos
         CountImageDir = 0
         ReDim ListOfImage(CountImageDir + 1)
 
-        For Each Archivo In Fichero.Files
+        For Each Archivo In Carpeta.Files
             ' Extensions are lowercased first, so .JPG also qualifies. At most 37 paths are
             ' collected, and only 36 are drawn.
             If LCase(FileExtension(Archivo.Path)) = "bmp" Or
@@ -729,9 +729,9 @@ Public Class Graficos
     Public Function CambiarTamano(ByVal Imagen As Image, ByVal X As Integer, ByVal Y As Integer) As Image
         On Error Resume Next
         Dim Dimension As Bitmap = New Bitmap(X, Y)
-        Dim Rectangle As Graphics = Graphics.FromImage(Dimension)
-        Rectangle.DrawImage(Imagen, 0, 0, X, Y)
-        Rectangle.Dispose()
+        Dim Graf As Graphics = Graphics.FromImage(Dimension)
+        Graf.DrawImage(Imagen, 0, 0, X, Y)
+        Graf.Dispose()
         Imagen1.Image = Dimension.Clone
         CambiarTamano = Imagen1.Image.Clone
     End Function
