@@ -81,7 +81,7 @@ Partial Public Class Form1
     Friend WithEvents MenuCrearMarcoVertical As ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem26 As ToolStripSeparator
 
-#Region "PRIMERA PARTE : Variables compartidas"
+#Region "Variables compartidas"
     ' ====== VARIABLES COMPARTIDAS ====== 
     ' ================== ========================================
     Dim ArchivoMaestro As String '                  Id del Archivo Master 
